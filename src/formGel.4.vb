@@ -1,0 +1,4 @@
+Partial Public Class formGel
+    Inherits System.Windows.Forms.Form
+
+End Class

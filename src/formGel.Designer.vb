@@ -1,0 +1,49 @@
+Partial Class formGel
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnusubGelLabelPositionInside As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnusubGelLabelPositionLeft As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnusubGelLabelPositionRight As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnusubGelToClipboard As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnusubGelToFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGelAnalysisHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGelExitToMainMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tbrGelToClipboard As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tbrGelToFile As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tbrGelSep1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tbrGelLoadSegmentPositions As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tbrGelSaveSegmentPositions As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tbrGelSep2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tbrGelCopySegment As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tbrGelDeleteSegment As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tbrGelSep3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tbrGelAnalysisHelp As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuGelCustomerSupport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolTipGel As System.Windows.Forms.ToolTip
+    Friend WithEvents mnuGelSep4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tbrGelDpi As System.Windows.Forms.ToolStripButton
+    Friend WithEvents OpenImageDialogGel As DTI.ImageMan.Winforms.OpenImageDialog
+    Friend WithEvents TimerScrollGel As System.Windows.Forms.Timer
+    Friend WithEvents TimerMemoryGel As System.Windows.Forms.Timer
+    Friend WithEvents PanelGelMain As System.Windows.Forms.Panel
+    Friend WithEvents PictureBoxGelMain As System.Windows.Forms.PictureBox
+    Friend WithEvents PanelGelShape1 As System.Windows.Forms.Panel
+    Friend WithEvents LinepbGelIMVert As System.Windows.Forms.PictureBox
+    Friend WithEvents LinepbGelIMHoriz As System.Windows.Forms.PictureBox
+    Friend WithEvents ImagemanGelMain As DTI.ImageMan.Winforms.Viewer
+    Friend WithEvents PanelGelStatusBkg As System.Windows.Forms.Panel
+    Friend WithEvents PictureBoxGelModeArrow As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxGelMode As System.Windows.Forms.PictureBox
+    Friend WithEvents ButtonGelAnalyze As System.Windows.Forms.Button
+    Friend WithEvents PanelGelMessageMain As System.Windows.Forms.Panel
+    Friend WithEvents LabelGelCrosshairColor As System.Windows.Forms.Label
+    Friend WithEvents LabelGelCrosshairCoor As System.Windows.Forms.Label
+    Friend WithEvents LabelGelMessageMain As System.Windows.Forms.Label
+    Friend WithEvents PanelGelToolsDensity As System.Windows.Forms.Panel
+    Friend WithEvents GridGelSetup As System.Windows.Forms.DataGridView
+    Friend WithEvents GridGelResults As System.Windows.Forms.DataGridView
+    Friend WithEvents mnuGelSetMainImageView As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnusubGelView1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnusubGelView2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnusubGelView4 As System.Windows.Forms.ToolStripMenuItem
+End Class

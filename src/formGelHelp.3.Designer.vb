@@ -1,0 +1,52 @@
+Partial Class formGelHelp
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuHelpGelSetDigitizingSpeed As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpGelExpandReduceResultsGrid As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpGelSetScreenColors As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpGelCurrentSettingsAndImageInfo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpGelSep10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuHelpGelCopyScreenImage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpGelSaveGelData As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpGelSaveIntensityCalibrationData As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpGelSaveSegmentPositions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpGelLoadSegmentPositions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpGelAnalyzingGels As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpGelExperimental As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpGelObtainingTheImage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpGelSoftwareAnalysis As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpGelSep11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuHelpGelResultsGrid As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpGelResultsGridDataDefinitions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpGelSegmentLabels As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpGelSep12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuHelpGelCalibratingConcentrationValues As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpGelEditingYPositionValues As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpGelCalibratingRelativeMobilityValues As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpGelCalibratingMolecularWeightValues As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpGelSep13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuHelpGelConcentrationCurve As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpGelMolecularWeightCurve As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpGelSep14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuHelpGelHelpfulAnalysisHints As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpGelSep9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PanelHelpMode As System.Windows.Forms.Panel
+    Friend WithEvents LabelHelpModeSize As System.Windows.Forms.Label
+    Friend WithEvents ButtonHelpMode As System.Windows.Forms.Button
+    Friend WithEvents LabelHelpMode3 As System.Windows.Forms.Label
+    Friend WithEvents LabelHelpMode2 As System.Windows.Forms.Label
+    Friend WithEvents PictureBoxHelpMode As System.Windows.Forms.PictureBox
+    Friend WithEvents LabelHelpMode1 As System.Windows.Forms.Label
+    Friend WithEvents PanelHelpOptions As System.Windows.Forms.Panel
+    Friend WithEvents LabelHelpOptionsSize As System.Windows.Forms.Label
+    Friend WithEvents ButtonHelpOptions As System.Windows.Forms.Button
+    Friend WithEvents LabelHelpOptions2 As System.Windows.Forms.Label
+    Friend WithEvents PictureBoxHelpOptions As System.Windows.Forms.PictureBox
+    Friend WithEvents LabelHelpOptions1 As System.Windows.Forms.Label
+    Friend WithEvents PanelHelpGeneral As System.Windows.Forms.Panel
+    Friend WithEvents LabelHelpGeneralSize As System.Windows.Forms.Label
+    Friend WithEvents ButtonHelpGeneral As System.Windows.Forms.Button
+    Friend WithEvents LabelHelpGeneral2 As System.Windows.Forms.Label
+    Friend WithEvents PictureBoxHelpGeneral As System.Windows.Forms.PictureBox
+    Friend WithEvents LabelHelpGeneral1 As System.Windows.Forms.Label
+End Class

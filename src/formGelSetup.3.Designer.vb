@@ -1,0 +1,51 @@
+Partial Class formGelSetup
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBoxSaturationChecking As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonSaturationCheckingHelp As System.Windows.Forms.Button
+    Friend WithEvents RadioButtonSaturationChecking2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonSaturationChecking1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBoxSequenceMode As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonACGTSequenceModeHelp As System.Windows.Forms.Button
+    Friend WithEvents RadioButtonSequenceMode2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonSequenceMode1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBoxLaneWidth As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonLaneWidthHelp As System.Windows.Forms.Button
+    Friend WithEvents RadioButtonLaneWidth2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonLaneWidth1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBoxGelSpeed As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonGelSpeedHelp As System.Windows.Forms.Button
+    Friend WithEvents RadioButtonGelSpeed1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBoxLaneDrawing As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonLaneDrawingHelp As System.Windows.Forms.Button
+    Friend WithEvents RadioButtonLaneDrawing2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonLaneDrawing1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBoxOpticalIntensity As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonOpticalIntensityHelp As System.Windows.Forms.Button
+    Friend WithEvents RadioButtonOpticalIntensity2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonOpticalIntensity1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBoxBackground As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonBackgroundCorrectionHelp As System.Windows.Forms.Button
+    Friend WithEvents RadioButtonBackground4 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonBackground3 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonBackground2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonBackground1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBoxGelColorMode As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelColorMode As System.Windows.Forms.Label
+    Friend WithEvents ButtonGelColorModeHelp As System.Windows.Forms.Button
+    Friend WithEvents TextBoxColorMode As System.Windows.Forms.TextBox
+    Friend WithEvents RadioButtonColorMode2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonColorMode1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBoxGelMainImageView As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonGelMainImageViewHelp As System.Windows.Forms.Button
+    Friend WithEvents RadioButtonGelMainImageView2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonGelMainImageView1 As System.Windows.Forms.RadioButton
+    Friend WithEvents TimerHighlightGel As System.Windows.Forms.Timer
+    Friend WithEvents RadioButtonBackground7 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonBackground6 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonBackground5 As System.Windows.Forms.RadioButton
+    Friend WithEvents LabelBackground2 As System.Windows.Forms.Label
+    Friend WithEvents LabelBackground1 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxLaneDrawing2 As System.Windows.Forms.TextBox
+    Friend WithEvents LabelLaneDrawing2 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,52 @@
+Partial Class formGraph
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tbrGraph As System.Windows.Forms.ToolStrip
+    Friend WithEvents tbrGraphToClipboard As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tbrGraphToFile As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tbrGraphSep1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tbrGraphDrawPoints As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tbrGraphDrawLines As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tbrGraphScale As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tbrGraphAdjust As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tbrGraphSep3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tbrGraphGraphingHelp As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuGraph As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuGraphOptions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGraphUndoMostRecentPointDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGraphSep1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuGraphDrawPoints As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGraphDrawLines As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGraphSep3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuGraphXDirection As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnusubGraphXLowToHigh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnusubGraphXHighToLow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGraphYDirection As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnusubGraphYLowToHigh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnusubGraphYHighToLow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGraphScale As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGraphAdjust As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGraphSep4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuGraphSetGraphColors As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGraphSetDataEraserSize As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnusubGraphEraser5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnusubGraphEraser10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnusubGraphEraser25 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnusubGraphEraser50 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnusubGraphEraser100 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGraphSep3a As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnusubGraphEraserCustom As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGraphEditInsertMode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnusubGraphKeyboard As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnusubGraphMouse As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGraphTemporaryFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnusubGraphAddCurrentDataPoint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnusubGraphClearTemporaryData As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnusubGraphCopyTemporaryData As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGraphSep6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuGraphCopyScreenImage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGraphLoadxyData As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGraphSavexyData As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnusubGraphToClipboard As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnusubGraphToFile As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,4 @@
+Partial Class formXY
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,50 @@
+Partial Class formXYHelp
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PanelHelpMode As System.Windows.Forms.Panel
+    Friend WithEvents LabelHelpMode1 As System.Windows.Forms.Label
+    Friend WithEvents PictureBoxHelpMode As System.Windows.Forms.PictureBox
+    Friend WithEvents LabelHelpMode2 As System.Windows.Forms.Label
+    Friend WithEvents LabelHelpMode3 As System.Windows.Forms.Label
+    Friend WithEvents ButtonHelpMode As System.Windows.Forms.Button
+    Friend WithEvents LabelHelpModeSize As System.Windows.Forms.Label
+    Friend WithEvents PanelHelpOptions As System.Windows.Forms.Panel
+    Friend WithEvents LabelHelpOptionsSize As System.Windows.Forms.Label
+    Friend WithEvents ButtonHelpOptions As System.Windows.Forms.Button
+    Friend WithEvents LabelHelpOptions2 As System.Windows.Forms.Label
+    Friend WithEvents PictureBoxHelpOptions As System.Windows.Forms.PictureBox
+    Friend WithEvents LabelHelpOptions1 As System.Windows.Forms.Label
+    Friend WithEvents mnuHelpXY As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuHelpXYSetupHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYDraggingIcons As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYCrosshairMovement As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYSep1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuHelpXYDataLineColor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYGridLineColor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYLowestXAxisTickMark As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYHighestXAxisTickMark As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYLowestYAxisTickMark As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYHighestYAxisTickMark As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYPolarOriginLocation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYPolarrthetaLocation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYTiltedGraph As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYSep3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuHelpXYEndTheScan As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYUpperVerticalLimit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYLowerVerticalLimit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYFlatSpot As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYPauseBars As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYLineSideDivider As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYBeginTheScan As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYUpperRightCorner As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYLowerLeftCorner As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYDigitizingHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYDigitizingData As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYHelpfulDigitizingHints As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYAccuracyOfDigitizedData As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYOptionsHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYPointAssignmentMethod As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYManualPointAssignment As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYBarGraphType As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpXYLineFollowSide As System.Windows.Forms.ToolStripMenuItem
+End Class

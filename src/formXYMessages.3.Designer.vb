@@ -1,0 +1,57 @@
+Partial Class formXYMessages
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ButtonXYBarCancel As System.Windows.Forms.Button
+    Friend WithEvents ButtonXYBarOK As System.Windows.Forms.Button
+    Friend WithEvents PanelXYAccept As System.Windows.Forms.Panel
+    Friend WithEvents LabelXYAccept0 As System.Windows.Forms.Label
+    Friend WithEvents ButtonXYAccept1 As System.Windows.Forms.Button
+    Friend WithEvents LabelXYAccept3 As System.Windows.Forms.Label
+    Friend WithEvents LabelXYAccept2 As System.Windows.Forms.Label
+    Friend WithEvents LabelXYAccept1 As System.Windows.Forms.Label
+    Friend WithEvents ButtonXYAccept3 As System.Windows.Forms.Button
+    Friend WithEvents ButtonXYAccept2 As System.Windows.Forms.Button
+    Friend WithEvents PictureBoxXYSetColors1a As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxXYSetColors3a As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxXYSetColors2a As System.Windows.Forms.PictureBox
+    Friend WithEvents LabelXYBeginEnd0 As System.Windows.Forms.Label
+    Friend WithEvents PanelXYBeginEnd As System.Windows.Forms.Panel
+    Friend WithEvents ButtonXYBeginEndDisable As System.Windows.Forms.Button
+    Friend WithEvents ButtonXYBeginEndIgnore As System.Windows.Forms.Button
+    Friend WithEvents ButtonXYBeginEndReturn As System.Windows.Forms.Button
+    Friend WithEvents LabelXYBeginEnd1 As System.Windows.Forms.Label
+    Friend WithEvents LabelXYBeginEnd2 As System.Windows.Forms.Label
+    Friend WithEvents PictureBoxXYBeginEnd As System.Windows.Forms.PictureBox
+    Friend WithEvents LabelXYBeginEnd3 As System.Windows.Forms.Label
+    Friend WithEvents PanelGraphSetColors As System.Windows.Forms.Panel
+    Friend WithEvents GroupBoxGraphSetColors8 As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBoxGraphSetColors8a As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxGraphSetColors8 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBoxGraphSetColors5 As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBoxGraphSetColors5a As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxGraphSetColors5 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBoxGraphSetColors4 As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBoxGraphSetColors4a As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxGraphSetColors4 As System.Windows.Forms.PictureBox
+    Friend WithEvents PanelGraphSetColorsSample As System.Windows.Forms.Panel
+    Friend WithEvents LabelGraphSetColors3 As System.Windows.Forms.Label
+    Friend WithEvents LabelGraphSetColors1 As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxGraphSetColors3 As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBoxGraphSetColors3a As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxGraphSetColors3 As System.Windows.Forms.PictureBox
+    Friend WithEvents ButtonGraphSetColorsDefault As System.Windows.Forms.Button
+    Friend WithEvents ButtonGraphSetColorsOK As System.Windows.Forms.Button
+    Friend WithEvents GroupBoxGraphSetColors7 As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBoxGraphSetColors7a As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxGraphSetColors7 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBoxGraphSetColors2 As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBoxGraphSetColors2a As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxGraphSetColors2 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBoxGraphSetColors1 As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBoxGraphSetColors1a As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxGraphSetColors1 As System.Windows.Forms.PictureBox
+    Friend WithEvents LabelGraphSetColors0 As System.Windows.Forms.Label
+    Friend WithEvents LabelGraphSetColors2 As System.Windows.Forms.Label
+    Friend WithEvents PictureBoxGraphSample1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxGraphSample2 As System.Windows.Forms.PictureBox
+End Class

@@ -1,0 +1,52 @@
+Partial Class formXYSetup
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents RadioButtonXYSpeed5 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonXYSpeed4 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonXYSpeed3 As System.Windows.Forms.RadioButton
+    Friend WithEvents LabelSpeed1 As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxMultiLine As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButtonMultiLine3 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonMultiLine2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonMultiLine1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBoxCyclicFollow As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButtonCyclicFollow4 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonCyclicFollow3 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonCyclicFollow2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonCyclicFollow1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBoxCyclicReversal As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButtonCyclicReversal2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonCyclicReversal1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBoxBarType As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButtonBarType3 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonBarType2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonBarType1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBoxDashedMethod As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBoxDashedMethod As System.Windows.Forms.TextBox
+    Friend WithEvents LabelDashedMethod As System.Windows.Forms.Label
+    Friend WithEvents RadioButtonDashedMethod2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonDashedMethod1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBoxContourMethod As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBoxContourMethod As System.Windows.Forms.TextBox
+    Friend WithEvents LabelContourMethod As System.Windows.Forms.Label
+    Friend WithEvents RadioButtonContourMethod2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonContourMethod1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBoxContourFollow As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButtonContourFollow4 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonContourFollow3 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonContourFollow2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonContourFollow1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBoxRasterDirection As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButtonRasterDirection4 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonRasterDirection3 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonRasterDirection2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonRasterDirection1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBoxManualMethod As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelManualMethod As System.Windows.Forms.Label
+    Friend WithEvents TextBoxManualMethod As System.Windows.Forms.TextBox
+    Friend WithEvents RadioButtonManualMethod3 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonManualMethod2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonManualMethod1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBoxAngleUnits As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButtonAngleUnits2 As System.Windows.Forms.RadioButton
+End Class
