@@ -389,10 +389,10 @@ GeneralErrorHandler:
                         iPeakIndex = iPeakIndex - iPeakCount
                         DSDensityEraseArea()
                         For iSegIndex = 1 To iPeakCount
-                            LineShapeDensityDragVertical1.Item(iSegIndex).Visible = True
-                            LineShapeDensityDragVertical2.Item(iSegIndex).Visible = True
-                            RectangleShapeDensityDragBox1.Item(iSegIndex).Visible = True
-                            RectangleShapeDensityDragBox2.Item(iSegIndex).Visible = True
+                            LineShapeDensityDragVertical1(iSegIndex).Visible = True
+                            LineShapeDensityDragVertical2(iSegIndex).Visible = True
+                            RectangleShapeDensityDragBox1(iSegIndex).Visible = True
+                            RectangleShapeDensityDragBox2(iSegIndex).Visible = True
                         Next
                         DSDensityFindArea()
                     End If
@@ -460,7 +460,7 @@ GeneralErrorHandler:
                 End If
 
                 ' Y position lines are placed only when the first line shape exists.
-                If Me.LineShapeSegBox.Item(1) Is Nothing = False Then
+                If Me.LineShapeSegBox(1) Is Nothing = False Then
                     For iSegIndex = 1 To iGelNum
                         If iPanelWidth = iImageWidth Then
                             iXP1 = CInt(iGelBoxLeft(iSegIndex) + iShiftPixelX)
@@ -493,11 +493,11 @@ GeneralErrorHandler:
                             End If
 
                         End If
-                        Me.LineShapeSegBox.Item(iSegIndex).X1 = iXP1
-                        Me.LineShapeSegBox.Item(iSegIndex).X2 = iXP2Box
-                        Me.LineShapeSegBox.Item(iSegIndex).Y1 = iYP1
-                        Me.LineShapeSegBox.Item(iSegIndex).Y2 = iYP1
-                        Me.LineShapeSegBox.Item(iSegIndex).Visible = Not bHideYPosition
+                        Me.LineShapeSegBox(iSegIndex).X1 = iXP1
+                        Me.LineShapeSegBox(iSegIndex).X2 = iXP2Box
+                        Me.LineShapeSegBox(iSegIndex).Y1 = iYP1
+                        Me.LineShapeSegBox(iSegIndex).Y2 = iYP1
+                        Me.LineShapeSegBox(iSegIndex).Visible = Not bHideYPosition
                     Next
                 End If
 

@@ -82,7 +82,7 @@ Partial Public Class formGel
             ' and "a.tif". A name with no backslash leaves both empty.
             For iTempA = Len(cImageNameGel) To 1 Step -1
                 If Mid(cImageNameGel, iTempA, 1) = "\" Then
-                    cImageNameGelPath = Left(cImageNameGel, iTempA)
+                    cImageNameGelPath = Microsoft.VisualBasic.Left(cImageNameGel, iTempA)
                     cImageNameGelShort = Mid(cImageNameGel, iTempA + 1, Len(cImageNameGel) - iTempA)
                     Exit For
                 End If

@@ -3,7 +3,6 @@ Partial Public Class formGraph
 
 #Region " Declarations "
 
-    Private iFrame2 As Integer
     Private d As String
 
 #End Region

@@ -8,9 +8,6 @@ Partial Public Class formGraph
     '   Graph Frame Corners
     '   Data Points
 
-    Private iGraphUndoN() As Integer
-    Private sGraphUndoX() As Single
-    Private sGraphUndoY() As Single
 
 #End Region
 

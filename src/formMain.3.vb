@@ -301,7 +301,7 @@ errorhandler:
 
         ' Everything below runs only when iMarker is 999 and the first 15 characters of the name
         ' equal the literal.
-        If iMarker <> 999 Or Left(cUserName, 15) <> "SymeRix" Then Exit Sub
+        If iMarker <> 999 Or Microsoft.VisualBasic.Left(cUserName, 15) <> "Example Company" Then Exit Sub
 
         If iShowLoop <> 0 Then
             iShowLoop = 1

@@ -54,7 +54,7 @@ Partial Public Class formMain
             End If
         End If
         If iDownloadVar1 = 0 And iDownloadVar2 = 0 Then
-            cTimeValue = Timer
+            cTimeValue = Microsoft.VisualBasic.DateAndTime.Timer
             If cTimeValue = "" Then cTimeValue = "12345.678"
             For i = 1 To Len(cTimeValue) - 1 Step 2
                 If Mid(cTimeValue, i + 1, 1) <> "." And Mid(cTimeValue, i + 1, 1) <> "," Then cTempCa = cTempCa & Mid(cTimeValue, i + 1, 1)

@@ -83,7 +83,7 @@ Partial Public Class formXY
             ' empty.
             For iCount = Len(cImageNameXY) To 1 Step -1
                 If Mid(cImageNameXY, iCount, 1) = "\" Then
-                    cImageNameXYPath = Left(cImageNameXY, iCount)
+                    cImageNameXYPath = Microsoft.VisualBasic.Left(cImageNameXY, iCount)
                     cImageNameXYShort = Mid(cImageNameXY, iCount + 1, Len(cImageNameXY) - iCount)
                     Exit For
                 End If

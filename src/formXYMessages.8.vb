@@ -4,7 +4,7 @@ Option Explicit On
 Imports System.Math
 
 
-Partial Friend Class formXYMessages
+Partial Public Class formXYMessages
 	Inherits System.Windows.Forms.Form
 
 	Private Sub GeneralErrorHandler()

@@ -516,7 +516,7 @@ ErrorHandler:
 
         ' During a "PLEASE WAIT" message, Escape is only recorded in iKKFlag and not acted on
         ' here.
-        If e.KeyCode = Keys.Escape And UCase(Left(LabelXYMessageMain.Text, 11)) = "PLEASE WAIT" And Me.PanelXYMessageMain.Visible = True Then
+        If e.KeyCode = Keys.Escape And UCase(Microsoft.VisualBasic.Left(LabelXYMessageMain.Text, 11)) = "PLEASE WAIT" And Me.PanelXYMessageMain.Visible = True Then
             iKKFlag = Keys.Escape
             Exit Sub
         End If
