@@ -67,6 +67,7 @@ Partial Public Class formGelSetup
             formFloating.LabelDemoTutorial.Height = formFloating.LabelDemoTutorial.Height - 8
             formFloating.ButtonTutorialShowMe.Visible = False
             formFloating.ButtonTutorialShowMeAll.Visible = False
+            formTutorial = formFloating
             With formTutorial
                 .Text = "Demo Gel Tutorial"
                 .Show(Me)

@@ -68,7 +68,7 @@ Partial Public Class formSave
 
                 sYPos = sTopMargin + (i * fPrintFont.GetHeight(ev.Graphics))                            'Set y-coordinate of line
                                                                                                         'Prints xy data
-                If myCInt(sPolarVar(701)) = 0 Then                                                    'Cartesian data
+                If myCInt(sPolarVar(7)) = 0 Then                                                    'Cartesian data
                     ' i restarts at 0 on every page, so the column headers repeat at the top of
                     ' each page and use one of its rows.
                     If i = 0 Then
@@ -85,7 +85,7 @@ Partial Public Class formSave
 
                 End If
                                                                                                         'Polar data printing
-                If myCInt(sPolarVar(701)) = 1 Then
+                If myCInt(sPolarVar(7)) = 1 Then
                     If i = 0 Then
                         ev.Graphics.DrawString("r", fPrintFontUnderline, Brushes.Black, sLeftMargin, sYpos, New StringFormat)
                         ev.Graphics.DrawString(Chr(&HD8), fPrintFontUnderline, Brushes.Black, myCSng(sLeftMargin + (0.2 * ev.MarginBounds.Width)), sYPos, New StringFormat)
@@ -93,13 +93,13 @@ Partial Public Class formSave
                         sYPos = sTopMargin + (i * fPrintFont.GetHeight(ev.Graphics))
                     End If
 
-                    ' ConvertPolar is fed through slots 901 and 902 and its results are read from
-                    ' 1001 and 1002, so both inputs must be set before the call.
-                    sPolarVar(901) = sXTT(iPrintCount)
-                    sPolarVar(902) = sYTT(iPrintCount)
+                    ' ConvertPolar is fed through slots 9 and 10 and its results are read from
+                    ' 11 and 12, so both inputs must be set before the call.
+                    sPolarVar(9) = sXTT(iPrintCount)
+                    sPolarVar(10) = sYTT(iPrintCount)
                     Call ConvertPolar()
-                    ev.Graphics.DrawString(sPolarVar(1001), fPrintFont, Brushes.Black, sLeftMargin, sYpos, New StringFormat)
-                    ev.Graphics.DrawString(sPolarVar(1002), fPrintFont, Brushes.Black, myCSng(sLeftMargin + (0.2 * ev.MarginBounds.Width)), sYPos, New StringFormat)
+                    ev.Graphics.DrawString(sPolarVar(11), fPrintFont, Brushes.Black, sLeftMargin, sYpos, New StringFormat)
+                    ev.Graphics.DrawString(sPolarVar(12), fPrintFont, Brushes.Black, myCSng(sLeftMargin + (0.2 * ev.MarginBounds.Width)), sYPos, New StringFormat)
 
                 End If
 
@@ -332,7 +332,7 @@ L0:
         Array.Clear(sYTT, 0, sYTT.Length)
 
         ' Returns the layout to Cartesian along with the emptied point list.
-        sPolarVar(701) = 0.0
+        sPolarVar(7) = 0.0
 
         ' With the data gone there is nothing left to save, so the save prompt flag is dropped.
         bSavePrompt = False

@@ -123,7 +123,6 @@ Partial Class formSave
         Me.DataGridViewXY.ReadOnly = True
         Me.DataGridViewXY.RowHeadersWidth = 75
         Me.DataGridViewXY.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
-        Me.DataGridViewXY.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.ColumnHeaderSelect
         Me.DataGridViewXY.Size = New System.Drawing.Size(300, 370)
         Me.DataGridViewXY.TabIndex = 2
         '
@@ -144,6 +143,7 @@ Partial Class formSave
         Me.YValue.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.YValue.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.YValue.ToolTipText = "Y Value"
+        Me.DataGridViewXY.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.ColumnHeaderSelect
         '
         'ButtonViewXYCopy
         '
@@ -347,7 +347,6 @@ Partial Class formSave
         Me.DataGridViewGel.ReadOnly = True
         Me.DataGridViewGel.RowHeadersWidth = 50
         Me.DataGridViewGel.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
-        Me.DataGridViewGel.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.ColumnHeaderSelect
         Me.DataGridViewGel.Size = New System.Drawing.Size(500, 370)
         Me.DataGridViewGel.TabIndex = 3
         '
@@ -461,6 +460,7 @@ Partial Class formSave
         Me.Sequence.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.Sequence.Visible = False
         Me.Sequence.Width = 62
+        Me.DataGridViewGel.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.ColumnHeaderSelect
         '
         'OpenFileDialog1
         '

@@ -353,6 +353,10 @@ ErrorHandler:
         iCountXY5 = 1
         iCountXY4 = 1
         iSearchVar6 = 0
+        ' A symbol's pixels fit the raster box; one bounding box is kept per digitized point.
+        ReDim iRasterX((Math.Abs(iXPosURight - iXPosLLeft) + 1) * (Math.Abs(iYPosLLeft - iYPosURight) + 1))
+        ReDim iRasterY(UBound(iRasterX))
+        ReDim iRasterL1(iXYMaxNum + 1), iRasterL2(iXYMaxNum + 1), iRasterL3(iXYMaxNum + 1), iRasterL4(iXYMaxNum + 1)
 
         'disable edit menu
         mnuXYDelete.Enabled = False

@@ -7,7 +7,7 @@ Partial Public Class formXY
     ''' Runs on every activation, so the menu check marks are refreshed whenever the form regains
     ''' focus.
     ''' </summary>
-    Private Sub formXY_Activated(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub formXY_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated
 
         XYMenuCheck()
     End Sub
@@ -18,7 +18,7 @@ Partial Public Class formXY
     ''' Otherwise CloseFormXY runs and closing continues. Both conditions use And, which does not
     ''' short-circuit, so both flags are always read.
     ''' </summary>
-    Private Sub formXY_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+    Private Sub formXY_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         If iAutoExitFlag = 1 And iLocalExit = 0 Then
             e.Cancel = True
             ' Clearing the flag means only one close is cancelled. The next close with iLocalExit

@@ -6,7 +6,7 @@ Partial Public Class formXY
 
 #Region "vb6 code"
     '==========================================================================================
-    Private Sub formXY_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub formXY_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Any runtime error in the rest of the load jumps to LocalErrorHandler, so every step
         ' after the failing one is skipped and the form may open partly laid out.
         On Error GoTo LocalErrorHandler

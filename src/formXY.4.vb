@@ -316,10 +316,10 @@ ErrorHandler:
     End Sub
 
     Private Sub IMView2()
-        'imView2 - Use where iCountXY7 is variable in the imScaleTop calculation
+        'imView2 - Use where iYA is variable in the imScaleTop calculation
         imScaleLeft = iXA - iIMWidthHalf
-        ' The vertical centre comes from iCountXY7 instead of iYA.
-        imScaleTop = iCountXY7 - iIMHeightHalf
+        ' Every caller has just set iYA (with iTYA cleared), so the view centres on it.
+        imScaleTop = iYA - iIMHeightHalf
         ImagemanXYMain.ScrollableOrigin = New Point(imScaleLeft, imScaleTop)
         ImagemanXYMain.Refresh()
         If LinepbXYIMHoriz.Visible Or LinepbXYIMVert.Visible Then

@@ -153,8 +153,8 @@ Partial Public Class formXY
     ''' Pen and SolidBrush are disposable GDI+ objects. Replacing one without disposing it leaves
     ''' the old handle until finalization.
     ''' </summary>
-    Dim xyPen As Pen                            'variable for new XY screen Pen used for drawing symbols on screen
-    Dim xyBrush As SolidBrush                   'variable for new XY screen Pen used for drawing symbols on screen
+    Dim xyPen As New Pen(Color.Black, 0)        'variable for new XY screen Pen used for drawing symbols on screen
+    Dim xyBrush As New SolidBrush(Color.Black)  'variable for new XY screen Pen used for drawing symbols on screen
 
     Dim iXYPenShift As Integer
     Dim cMainLabel As String

@@ -24,7 +24,7 @@ Partial Public Class formXYHelp
             ' cHelpPage character for character. Note that "HelpOptionAngleUnits" has no "s" after
             ' "Option", unlike the others.
             Case Is = "HelpOptionsXYMainImageView", "HelpOptionsColorType", "HelpOptionsScale", "HelpOptionsScaleTimeDate", _
-                      "HelpOptionsLineDirection", "HelpOptionsGridLine", "HelpOptionsLineAlgorithm", "HelpOptionsSpeed", _
+                      "HelpOptionsLineSide", "HelpOptionsLineDirection", "HelpOptionsGridLine", "HelpOptionsLineAlgorithm", "HelpOptionsSpeed", _
                       "HelpOptionsMultiLine", "HelpOptionsCyclicFollow", "HelpOptionsCyclicReversal", "HelpOptionsBarType", _
                       "HelpOptionsDashedMethod", "HelpOptionsContourFollow", "HelpOptionsContourMethod", _
                       "HelpOptionsRasterDirection", "HelpOptionsManualMethod", "HelpOptionsManualAutoX", "HelpOptionAngleUnits"

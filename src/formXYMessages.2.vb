@@ -2,7 +2,7 @@ Partial Public Class formXYMessages
     Inherits System.Windows.Forms.Form
 
 
-	Private Sub formXYMessages_Load(sender As Object, e As EventArgs)
+	Private Sub formXYMessages_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 		If sSystemDpiRatio <> 1 Then	'change fonts for high dpi
 			Call AdjustFontsDpi()
 		End If
@@ -20,7 +20,7 @@ Partial Public Class formXYMessages
 		LabelXYTilt4.Text = ""
 	End Sub
 
-	Private Sub formXYMessages_Shown(sender As Object, e As EventArgs)
+	Private Sub formXYMessages_Shown(sender As Object, e As EventArgs) Handles Me.Shown
 		' This runs in Shown rather than Load, so the form is already on screen; the 100 ms wait
 		' comes before the message is chosen.
 		formMain.MyDelay(100)

@@ -9,7 +9,7 @@ Partial Public Class formXY
     ''' display, menus and crosshair. Any step that sets iCancelFlag to 1 closes the form and skips
     ''' everything after it.
     ''' </summary>
-    Private Sub formXY_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub formXY_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
 
         On Error GoTo ErrorHandler
 
@@ -418,7 +418,7 @@ ErrorHandler:
     '
     ' *********************************************************************************************
 
-    Private Sub formXY_Move(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub formXY_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
         CheckWindowSize()
     End Sub
 
@@ -426,14 +426,14 @@ ErrorHandler:
     ''' Maximize and restore change WindowState without a drag, which does not raise ResizeEnd. A
     ''' state change is therefore passed on here.
     ''' </summary>
-    Private Sub formXY_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub formXY_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         If iFormXYShown = 0 Then Exit Sub
         If Me.WindowState <> iTestWindowStateRef Then
             formXY_ResizeEnd(Nothing, System.EventArgs.Empty)
         End If
     End Sub
 
-    Private Sub formXY_ResizeEnd(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub formXY_ResizeEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ResizeEnd
 
         On Error GoTo ErrorHandler
 
@@ -459,7 +459,7 @@ ErrorHandler:
 
     End Sub
 
-    Private Sub formXY_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub formXY_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         '    Ctrl-Arrow         Moves magnify crosshair 10 pixels
         '        Arrow          Moves magnify crosshair 1 pixel and toolbar crosshair 1 screen pixel (= 1 image pixel if at full zoom)
@@ -526,14 +526,15 @@ ErrorHandler:
             Exit Sub
         End If
 
-        ' In intersecting line mode with several lines, Space is recorded as 999 in iKKFlag.
-        If iXYScanModeValue = 2 And iXYMultiLine = 1 And iCountXY2 = 1 Then
+        ' In intersecting line mode with several lines, Space is recorded as 999 in iKKFlag while
+        ' the scan is paused at a pause bar (iSearchVar5 = 1).
+        If iXYScanModeValue = 2 And iXYMultiLine = 1 And iSearchVar5 = 1 Then
             If e.KeyCode = Keys.Space Then
                 iKKFlag = 999
             End If
         End If
 
-        If (iXYScanModeType = 4 Or iXYScanModeType = 5) And iCountXY2 = 0 Then
+        If (iXYScanModeType = 4 Or iXYScanModeType = 5) And iSearchVar5 <> 1 Then
             If e.KeyCode = Keys.Space Then
                 iSelectPoint = 1
             End If

@@ -78,7 +78,7 @@ Namespace DTI.ImageMan
             Dim bmpCopy As New Bitmap(Bmp.Width, Bmp.Height, PixelFormat.Format32bppArgb)
             bmpCopy.SetResolution(oResolution.X, oResolution.Y)
             Using g As Graphics = Graphics.FromImage(bmpCopy)
-                g.DrawImageUnscaled(Bmp, 0, 0)
+                g.DrawImage(Bmp, New Rectangle(0, 0, Bmp.Width, Bmp.Height), 0, 0, Bmp.Width, Bmp.Height, GraphicsUnit.Pixel)
             End Using
             Return bmpCopy
         End Function
@@ -134,7 +134,8 @@ Namespace DTI.ImageMan
         Protected MustOverride ReadOnly Property Format As ImageFormat
 
         Public Sub Save(ByVal stream As Stream, ByVal img As ImImage, ByVal options As Object)
-            If Format Is ImageFormat.Jpeg AndAlso (img.Bmp.PixelFormat And PixelFormat.Indexed) <> 0 Then
+            ' System.Drawing writes palette images only as PNG, BMP and GIF; the others get the same pixels in colour.
+            If Not (Format.Equals(ImageFormat.Png) Or Format.Equals(ImageFormat.Bmp) Or Format.Equals(ImageFormat.Gif)) AndAlso (img.Bmp.PixelFormat And PixelFormat.Indexed) <> 0 Then
                 Using bmp32 As Bitmap = img.GetBitmapImage()
                     bmp32.Save(stream, Format)
                 End Using
@@ -281,7 +282,11 @@ Namespace DTI.ImageMan.Commands
         ''' <summary>32-bit pixels to the given depth: 1 by threshold, 4 and 8 by palette, 16 as RGB555.</summary>
         Friend Shared Function Convert(ByVal bmp32 As Bitmap, ByVal iDepth As Integer, ByVal bGray As Boolean) As ImImage
             Dim iW As Integer = bmp32.Width, iH As Integer = bmp32.Height
-            If iDepth >= 24 Then Return New ImImage(bmp32.Clone(New Rectangle(0, 0, iW, iH), PixelFormat.Format24bppRgb))
+            If iDepth >= 24 Then
+                Dim img24 As New ImImage(bmp32.Clone(New Rectangle(0, 0, iW, iH), PixelFormat.Format24bppRgb))
+                img24.iDepth = 24
+                Return img24
+            End If
             Dim iPixels() As Integer = ImImage.ReadPixels(bmp32)
             If iDepth > 8 Then
                 ' 16 bits: 5 bits a channel, stored back in a 32-bit bitmap that reports 16 bits.
@@ -312,11 +317,12 @@ Namespace DTI.ImageMan.Commands
                         Next
                     Next
                 Next
-                Dim iGray As Integer = 0
-                Do While colors.Count < iLevels
-                    iGray += 255 \ (iLevels - 252 + 1)
-                    colors.Add(Color.FromArgb(Math.Min(iGray, 254), Math.Min(iGray, 254), Math.Min(iGray, 254)))
-                Loop
+                ' The rest of the palette holds evenly spaced grays.
+                Dim iExtra As Integer = iLevels - colors.Count
+                For k As Integer = 1 To iExtra
+                    Dim v As Integer = k * 255 \ (iExtra + 1)
+                    colors.Add(Color.FromArgb(v, v, v))
+                Next
             End If
             Dim fmt As PixelFormat = If(iDepth = 1, PixelFormat.Format1bppIndexed, If(iDepth = 4, PixelFormat.Format4bppIndexed, PixelFormat.Format8bppIndexed))
             Dim bmpIdx As New Bitmap(iW, iH, fmt)
@@ -407,9 +413,19 @@ Namespace DTI.ImageMan.Commands
         Public Property MirrorOption As MirrorOptions
 
         Public Function Process(ByVal img As ImImage) As ImImage Implements IProcessImage.Process
-            Dim bmp32 As Bitmap = img.GetBitmapImage()
-            bmp32.RotateFlip(If(MirrorOption = MirrorOptions.Horizontal, RotateFlipType.RotateNoneFlipX, RotateFlipType.RotateNoneFlipY))
-            Return img.Derive(bmp32)
+            Dim iW As Integer = img.Width, iH As Integer = img.Height
+            Dim iPixels() As Integer = ImImage.ReadPixels(img.Bmp)
+            Dim iMirrored(iPixels.Length - 1) As Integer
+            For y As Integer = 0 To iH - 1
+                For x As Integer = 0 To iW - 1
+                    If MirrorOption = MirrorOptions.Horizontal Then
+                        iMirrored(y * iW + x) = iPixels(y * iW + iW - 1 - x)
+                    Else
+                        iMirrored(y * iW + x) = iPixels((iH - 1 - y) * iW + x)
+                    End If
+                Next
+            Next
+            Return img.Derive(ImImage.WritePixels(iMirrored, iW, iH))
         End Function
     End Class
 
