@@ -117,8 +117,8 @@ ErrorHandler:
         ptHotSpotIconDivider = New Point(IconDivider.Width \ 2, IconDivider.Height \ 2)
 
         ' The picture box takes its size for the current view first, so the parking places are
-        ' measured on the panel the icons will be drawn on.
-        ' The margins leave room for the shift and rounding of a magnified image (PBDrawIcons).
+        ' measured on the panel the icons will be drawn on. The bottom margin leaves room for the
+        ' shift and rounding PBDrawIcons applies on a magnified image.
         If bImageLoaded = True Then PBSetPictureSize()
         iParkX = 4
         iParkY = PictureBoxXYMain.ClientSize.Height - 2

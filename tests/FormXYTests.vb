@@ -233,6 +233,7 @@ Public Class FormXYTests
                    Finally
                        tXY.Stop()
                        tModal.Stop()
+                       fMain.Hide()
                    End Try
                    Assert.Contains(Ui.Answered, Function(a) a.StartsWith("FileDialog|Open Image File to Digitize|"))
                    AssertNoError()
