@@ -32,7 +32,7 @@ Public Class FormGelTests
         cDigMode = "G" : cFileType = "G" : iBypass = 1 : iCancelFlag = 0
         cImageNameGel = MakeGelImage() : cTempImageNameGel = ""
         iGelScanMode = iScanMode : iGelDrawMethod = 1 : iGelViewType = 1 : iGelLabelPositions = 1
-        iGelSequenceMode = iSequence : iGelLaneWidthMode = 1 : iGelScanDirection = 1
+        iGelSequenceMode = iSequence : iGelLaneWidthMode = 1 : iGelScanDirection = 1 : iGelColorMode = 2
         cGelModeText1 = If(iScanMode = 1, "Lane", "Segment") : cGelModeText2 = cGelModeText1 & "s"
         cGelModeText3 = If(iScanMode = 3, "Dot Blot", cGelModeText1) : cGelModeText4 = If(iScanMode = 3, "Dot Blot Segments", cGelModeText2)
         iWindowLeft = 0 : iWindowTop = 0 : iWindowWidth = 1000 : iWindowHeight = 760 : iWindowState = 0
