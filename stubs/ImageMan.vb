@@ -125,7 +125,7 @@ Namespace DTI.ImageMan
         Friend Function Derive(ByVal bmp32 As Bitmap) As ImImage
             bmp32.SetResolution(oResolution.X, oResolution.Y)
             Dim iDepth As Integer = BitDepth
-            If iDepth >= 24 Then Return New ImImage(bmp32)
+            If iDepth > 24 Then Return New ImImage(bmp32)
             Return Commands.ModifyBitDepthCommand.Convert(bmp32, iDepth, oPalette.Grayscale)
         End Function
     End Class
