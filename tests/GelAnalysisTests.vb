@@ -826,4 +826,71 @@ Public Class GelAnalysisTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub CalibrationSavedToAFileIsLoadedBackWhenAGelOpensWithTheCalibFile()
+        Ui.Run(Sub()
+                   Dim cImage As String = MakeBandImage(300, 200, CalibrationPatches)
+                   Dim cFile As String = IO.Path.Combine(Ui.TempDir, "h12calib.txt")
+                   Dim t As Timer = DrawRegionsLater({{25, 125, 40, 140}, {75, 125, 90, 140}, {125, 125, 140, 140}, {175, 125, 190, 140}}, {"0", "70", "160", "250"})
+                   Dim f As formGel = OpenGel(cImage, 2, 6)
+                   t.Stop()
+                   Dim sA As Single = sCalibrateLSQA, sB As Single = sCalibrateLSQB, sC As Single = sCalibrateLSQC
+                   Try
+                       Assert.NotEqual(0.0!, sC)
+                       Ui.FileAnswers.Enqueue(cFile)
+                       Ui.Click(f.mnuGelSaveIntensityCalibrationData)
+                       Assert.True(IO.File.Exists(cFile))
+                   Finally
+                       CloseGel(f)
+                   End Try
+                   sCalibrateLSQA = 0 : sCalibrateLSQB = 0 : sCalibrateLSQC = 0
+                   ' Background correction 7 reads the coefficients from the Calib File as the gel opens.
+                   Ui.FileAnswers.Enqueue(cFile)
+                   f = OpenGel(cImage, 2, 7)
+                   Try
+                       Assert.Equal(0, Ui.FileAnswers.Count)
+                       ' The file holds each coefficient to the seven digits a Single prints.
+                       Assert.Equal(1.0, sCalibrateLSQA / sA, 6)
+                       Assert.Equal(1.0, sCalibrateLSQB / sB, 6)
+                       Assert.Equal(1.0, sCalibrateLSQC / sC, 6)
+                       AssertNoErrors()
+                   Finally
+                       iGelBackCorrection = 1
+                       CloseGel(f)
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ResultsToClipboardCopiesTheSelectedGridWithItsHeaders()
+        Ui.Run(Sub()
+                   Dim cImage As String = Nothing
+                   Dim f As formGel = AnalyzedSegments(cImage)
+                   Try
+                       Clipboard.Clear()
+                       Dim lSeen As New List(Of String)
+                       ' formSave shows the results on its copy page; select all and press Copy.
+                       Dim t As Timer = AnswerModal(Function(frm As Form)
+                                                        Dim fs As formSave = TryCast(frm, formSave)
+                                                        If fs Is Nothing OrElse fs.Text <> "Copy gel Data to Clipboard" OrElse fs.DataGridViewGel.RowCount = 0 OrElse fs.Cursor IsNot Cursors.Default Then Return False
+                                                        fs.DataGridViewGel.SelectAll()
+                                                        lSeen.Add("rows " & fs.DataGridViewGel.RowCount)
+                                                        Ui.Click(fs.ButtonViewGelCopy)
+                                                        Return True
+                                                    End Function)
+                       Ui.Click(f.ButtonResultsSaveClip)
+                       t.Stop()
+                       Assert.Equal({"rows 4"}, lSeen)
+                       Dim cText As String = Clipboard.GetText()
+                       Assert.StartsWith("Segment" & vbTab & "Pixel Total", cText)
+                       For i As Integer = 0 To 3
+                           Assert.Contains(CStr(200 * SegmentBands(i, 4)), cText)
+                       Next
+                       AssertNoErrors()
+                   Finally
+                       CloseGel(f)
+                   End Try
+               End Sub)
+    End Sub
+
 End Class
