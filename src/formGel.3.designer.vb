@@ -1140,7 +1140,7 @@ Partial Class formGel
         Me.KeyPreview = True
         Me.Name = "formGel"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
-        Me.Text = "UN-SCAN-IT gel"
+        Me.Text = ""
         Me.mnuGel.ResumeLayout(False)
         Me.mnuGel.PerformLayout()
         Me.tbrGel.ResumeLayout(False)

@@ -77,7 +77,7 @@ Public Class DigitizeTests
     ''' </summary>
     Private Shared Function OpenXY(ByVal cImage As String, ByVal iModeType As Integer, ByVal iModeValue As Integer, Optional ByVal setOptions As Action = Nothing) As formXY
         Ui.Invoke(Ui.GetValue(MyForms(), "formMain"), "SetDefaultValues")
-        cProductKey = "XY" : cProductName = "UN-SCAN-IT" : bDemo = False : bAnnualFlag = False
+        cProductKey = "XY" : cProductName = "Full Edition" : bDemo = False : bAnnualFlag = False
         cDigMode = "R" : cFileType = "D" : cFileType2 = "D" : iBypass = 1 : iCancelFlag = 0
         cImageNameXY = cImage : iXYDemoImage = 0
         iWindowLeft = 0 : iWindowTop = 0 : iWindowWidth = 1000 : iWindowHeight = 760 : iWindowState = 0

@@ -90,7 +90,7 @@ Public Class GraphSaveTests
                    Dim cLines() As String = File.ReadAllLines(cFile)
                    Assert.Equal(1001, cLines.Length)
                    Assert.Equal(sXTT(1) & "," & sYTT(1), cLines(0))
-                   Assert.StartsWith("UN-SCAN-IT Demo Program File Serial No: ", cLines(1000))
+                   Assert.Contains(" File Serial No: ", cLines(1000))
 
                    Ui.Invoke(main, "mnuMainClear_Click", main, EventArgs.Empty)
                    Assert.Equal(0, iXYNum)
