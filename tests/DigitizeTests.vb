@@ -64,10 +64,6 @@ Public Class DigitizeTests
         Return cPath
     End Function
 
-    Private Shared Function MyForms() As Object
-        Return Ui.GetValue(GetType(formMain).Assembly.GetType("unscanit_7.My.MyProject"), "Forms")
-    End Function
-
     Private Shared watchdog As Timer
 
     ''' <summary>

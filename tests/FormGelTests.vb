@@ -21,10 +21,6 @@ Public Class FormGelTests
         Return cPath
     End Function
 
-    Private Shared Function MyForms() As Object
-        Return Ui.GetValue(GetType(formMain).Assembly.GetType("unscanit_7.My.MyProject"), "Forms")
-    End Function
-
     ''' <summary>Opens formGel (its default instance, as formMain does) on an own test image.</summary>
     Private Shared Function OpenGel(Optional ByVal iScanMode As Integer = 1, Optional ByVal iSequence As Integer = 1) As formGel
         Ui.Invoke(Ui.GetValue(MyForms(), "formMain"), "SetDefaultValues")
@@ -42,12 +38,6 @@ Public Class FormGelTests
         Ui.Pump(600)
         Return f
     End Function
-
-    Private Shared Sub CloseGel(ByVal f As formGel)
-        Ui.SetValue(MyForms(), "formGel", Nothing)
-        f.Dispose()
-        iGelNum = 0
-    End Sub
 
     ''' <summary>Drags a box with the left button on the main picture, from (x1, y1) to (x2, y2) in image pixels.</summary>
     Private Shared Sub DrawBox(ByVal f As formGel, ByVal x1 As Integer, ByVal y1 As Integer, ByVal x2 As Integer, ByVal y2 As Integer)
@@ -76,21 +66,6 @@ Public Class FormGelTests
         Assert.DoesNotContain(Ui.Answered, Function(c As String) c.Contains("A general error"))
     End Sub
 
-    ''' <summary>Answers modal windows other than message boxes (InputBox, the program's dialogs) with an own timer.</summary>
-    Private Shared Function AnswerModal(ByVal answer As Func(Of Form, Boolean)) As Timer
-        Dim timerModal As New Timer With {.Interval = 100}
-        AddHandler timerModal.Tick, Sub()
-                                        For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                            If frm.Modal AndAlso frm.Visible AndAlso Not frm.GetType().Name.Contains("MessageBox") AndAlso answer(frm) Then
-                                                timerModal.Stop()
-                                                Exit For
-                                            End If
-                                        Next
-                                    End Sub
-        timerModal.Start()
-        Return timerModal
-    End Function
-
     ''' <summary>Types a value into the open InputBox and presses OK.</summary>
     Private Shared Function AnswerInputBox(ByVal cValue As String) As Timer
         Return AnswerModal(Function(frm As Form)
@@ -101,15 +76,6 @@ Public Class FormGelTests
                                AllControls(frm).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick()
                                Return True
                            End Function)
-    End Function
-
-    Private Shared Function AllControls(ByVal ctl As Control) As IEnumerable(Of Control)
-        Dim list As New List(Of Control)
-        For Each c As Control In ctl.Controls
-            list.Add(c)
-            list.AddRange(AllControls(c))
-        Next
-        Return list
     End Function
 
     <Fact>

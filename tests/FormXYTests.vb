@@ -26,10 +26,6 @@ Public Class FormXYTests
         Return cPath
     End Function
 
-    Private Shared Function MyForms() As Object
-        Return Ui.GetValue(GetType(formMain).Assembly.GetType("unscanit_7.My.MyProject"), "Forms")
-    End Function
-
     Private Shared Function Tutorial() As formFloating
         Return CType(Ui.GetValue(MyForms(), "formFloating"), formFloating)
     End Function

@@ -54,10 +54,6 @@ Public Class GelAnalysisTests
         Return CInt(Math.Round(iPeak * (1 - Math.Abs(iOffset) / 12.0)))
     End Function
 
-    Private Shared Function MyForms() As Object
-        Return Ui.GetValue(GetType(formMain).Assembly.GetType("unscanit_7.My.MyProject"), "Forms")
-    End Function
-
     ''' <summary>Opens formGel (its default instance, as formMain does) on a test gel.</summary>
     Private Shared Function OpenGel(ByVal cImage As String, ByVal iScanMode As Integer, Optional ByVal iBackCorrection As Integer = 1) As formGel
         Ui.Invoke(Ui.GetValue(MyForms(), "formMain"), "SetDefaultValues")
@@ -77,12 +73,6 @@ Public Class GelAnalysisTests
         Ui.Pump(600)
         Return f
     End Function
-
-    Private Shared Sub CloseGel(ByVal f As formGel)
-        Ui.SetValue(MyForms(), "formGel", Nothing)
-        f.Dispose()
-        iGelNum = 0
-    End Sub
 
     ''' <summary>Drags a box with the left button on the main picture, from (x1, y1) to (x2, y2) in image pixels.</summary>
     Private Shared Sub DrawBox(ByVal f As formGel, ByVal x1 As Integer, ByVal y1 As Integer, ByVal x2 As Integer, ByVal y2 As Integer)
@@ -107,21 +97,6 @@ Public Class GelAnalysisTests
         Assert.DoesNotContain(Ui.Answered, Function(c As String) c.Contains("general error") OrElse c.Contains("occurred in module"))
     End Sub
 
-    ''' <summary>Answers the program's own modal windows (InputBox, formGelMessages) with an own timer.</summary>
-    Private Shared Function AnswerModal(ByVal answer As Func(Of Form, Boolean)) As Timer
-        Dim timerModal As New Timer With {.Interval = 100}
-        AddHandler timerModal.Tick, Sub()
-                                        For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                            If frm.Modal AndAlso frm.Visible AndAlso Not frm.GetType().Name.Contains("MessageBox") AndAlso answer(frm) Then
-                                                timerModal.Stop()
-                                                Exit For
-                                            End If
-                                        Next
-                                    End Sub
-        timerModal.Start()
-        Return timerModal
-    End Function
-
     ''' <summary>Types a value into the open InputBox and presses OK.</summary>
     Private Shared Sub WithInputBox(ByVal cValue As String, ByVal action As Action)
         Dim t As Timer = AnswerModal(Function(frm As Form)
@@ -135,15 +110,6 @@ Public Class GelAnalysisTests
         action()
         t.Stop()
     End Sub
-
-    Private Shared Function AllControls(ByVal ctl As Control) As IEnumerable(Of Control)
-        Dim list As New List(Of Control)
-        For Each c As Control In ctl.Controls
-            list.Add(c)
-            list.AddRange(AllControls(c))
-        Next
-        Return list
-    End Function
 
     Private Shared Sub DoubleClickResult(ByVal f As formGel, ByVal iColumn As Integer, ByVal iRow As Integer)
         Ui.Invoke(f, "GridGelResults_CellMouseDoubleClick", f.GridGelResults, New DataGridViewCellMouseEventArgs(iColumn, iRow, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)))

@@ -36,27 +36,6 @@ Public Class GelSetupTests
         Return f
     End Function
 
-    ''' <summary>
-    ''' Starts a timer that closes the program's modal window of the given type once note() returns
-    ''' text for it (Nothing = not filled in yet), keeping that text in lNotes.
-    ''' </summary>
-    Private Shared Function CloseWhenShown(ByVal cTypeName As String, ByVal note As Func(Of Form, String), ByVal lNotes As List(Of String)) As Timer
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                   If f.GetType().Name = cTypeName AndAlso f.Visible AndAlso f.Modal Then
-                                       Dim cNote As String = note(f)
-                                       If cNote IsNot Nothing Then
-                                           lNotes.Add(cNote)
-                                           f.Close()
-                                       End If
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Return t
-    End Function
-
     Private Shared Function HelpModeNote(ByVal f As Form) As String
         Dim h As unscanit_7.formGelHelp = CType(f, unscanit_7.formGelHelp)
         If Not h.PanelHelpMode.Visible Then Return Nothing
@@ -68,10 +47,6 @@ Public Class GelSetupTests
         If Not h.PanelHelpOptions.Visible Then Return Nothing
         Return h.Text & "|" & h.LabelHelpOptions1.Text
     End Function
-
-    Private Shared Sub MouseDownAt(ByVal ctl As Control, ByVal iX As Integer, ByVal iY As Integer)
-        Ui.Invoke(ctl, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, iX, iY, 0))
-    End Sub
 
     ' ---------------------------------------------------------------- sample image page
 
