@@ -254,16 +254,7 @@ ErrorHandler:
 
         If formTutorial Is Nothing Then Exit Sub
 
-        Dim rectScreen As Rectangle = Screen.FromControl(Me).WorkingArea
-        Dim iLeft As Integer = Me.Left + Me.Width
-        Dim iTop As Integer = Me.Top
-
-        If iLeft + formTutorial.Width > rectScreen.Right Then iLeft = Me.Left - formTutorial.Width
-        If iLeft < rectScreen.Left Then iLeft = rectScreen.Right - formTutorial.Width
-        If iTop + formTutorial.Height > rectScreen.Bottom Then iTop = rectScreen.Bottom - formTutorial.Height
-        If iTop < rectScreen.Top Then iTop = rectScreen.Top
-
-        formTutorial.Location = New Point(iLeft, iTop)
+        formTutorial.Location = TutorialLocationBeside(Me, formTutorial)
 
         Exit Sub
 
