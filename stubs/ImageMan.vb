@@ -31,8 +31,9 @@ Namespace DTI.ImageMan
 
         Public Sub New(ByVal bmpSource As Bitmap, Optional ByVal bGrayscale As Boolean = False)
             Bmp = bmpSource
-            oResolution.X = bmpSource.HorizontalResolution
-            oResolution.Y = bmpSource.VerticalResolution
+            ' An image with no stored resolution reports 0 dpi: it gets the screen's 96 dpi.
+            oResolution.X = If(bmpSource.HorizontalResolution > 0, bmpSource.HorizontalResolution, 96)
+            oResolution.Y = If(bmpSource.VerticalResolution > 0, bmpSource.VerticalResolution, 96)
             oPalette.Grayscale = bGrayscale
             If (bmpSource.PixelFormat And PixelFormat.Indexed) <> 0 Then
                 Dim bGray As Boolean = bmpSource.Palette.Entries.Length > 0

@@ -6,9 +6,9 @@ Imports unscanit_7.modGlobals
 
 Public Class FormGelTests
 
-    ''' <summary>A 400x300 colour test gel the test draws: light background, four dark lanes.</summary>
+    ''' <summary>A 400x300 colour test gel the test draws: light background, four dark lanes (a BMP, which stores no resolution).</summary>
     Private Shared Function MakeGelImage() As String
-        Dim cPath As String = IO.Path.Combine(IO.Path.GetTempPath(), "h10gel-" & Guid.NewGuid().ToString("N") & ".png")
+        Dim cPath As String = IO.Path.Combine(IO.Path.GetTempPath(), "h10gel-" & Guid.NewGuid().ToString("N") & ".bmp")
         Using bmp As New Bitmap(400, 300, Imaging.PixelFormat.Format24bppRgb)
             Using g As Graphics = Graphics.FromImage(bmp)
                 g.Clear(Color.FromArgb(230, 230, 230))
@@ -16,7 +16,7 @@ Public Class FormGelTests
                     g.FillRectangle(Brushes.DimGray, 40 + i * 90, 40, 40, 220)
                 Next
             End Using
-            bmp.Save(cPath, Imaging.ImageFormat.Png)
+            bmp.Save(cPath, Imaging.ImageFormat.Bmp)
         End Using
         Return cPath
     End Function
@@ -86,6 +86,9 @@ Public Class FormGelTests
                        Assert.True(f.Visible)
                        Assert.Equal(400, iImageWidth)
                        Assert.Equal(300, iImageHeight)
+                       Dim bmpPixels As Bitmap = CType(Ui.GetValue(f, "bmpGetPixel"), Bitmap)
+                       Assert.Equal(Color.DimGray.ToArgb, bmpPixels.GetPixel(60, 100).ToArgb)
+                       Assert.Equal(Color.FromArgb(230, 230, 230).ToArgb, bmpPixels.GetPixel(100, 100).ToArgb)
                        Assert.Equal(1, f.ImagemanGelMain.Images.Count)
                        Assert.NotNull(f.PictureBoxGelMode.BackgroundImage)
                        Assert.True(f.PictureBoxGelModeArrow.Visible)

@@ -21,7 +21,7 @@ Public Class FormXYTests
                 g.DrawLine(Pens.Black, 20, 10, 20, 130)
                 g.DrawLine(Pens.Gray, 20, 80, iWidth - 10, 80)
             End Using
-            bmp.Save(cPath, If(cPath.EndsWith(".tif"), Imaging.ImageFormat.Tiff, Imaging.ImageFormat.Png))
+            bmp.Save(cPath, If(cPath.EndsWith(".tif"), Imaging.ImageFormat.Tiff, If(cPath.EndsWith(".bmp"), Imaging.ImageFormat.Bmp, Imaging.ImageFormat.Png)))
         End Using
         Return cPath
     End Function
@@ -43,8 +43,10 @@ Public Class FormXYTests
     End Sub
 
     ''' <summary>Opens formXY (its default instance) as Return to Current Graph does, setup pages bypassed.</summary>
-    Private Shared Function OpenXY(Optional ByVal iModeValue As Integer = 9, Optional ByVal iModeType As Integer = 4, Optional ByVal cImage As String = Nothing) As formXY
+    Private Shared Function OpenXY(Optional ByVal iModeValue As Integer = 9, Optional ByVal iModeType As Integer = 4, Optional ByVal cImage As String = Nothing, Optional ByVal iDemoImage As Integer = 0) As formXY
         SetEdition(iModeValue, iModeType)
+        ' A demo sample image opens in the demo edition.
+        If iDemoImage > 0 Then bDemo = True : iXYDemoImage = iDemoImage
         cDigMode = "R" : cFileType = "D" : cFileType2 = "D" : iBypass = 1
         cImageNameXY = If(cImage, MakeGraphImage())
         Dim f As formXY = CType(Ui.GetValue(MyForms(), "formXY"), formXY)
@@ -164,11 +166,15 @@ Public Class FormXYTests
     <Fact>
     Public Sub ReturnToCurrentGraphOpensOwnImageWithMagnifierAndTabletIcons()
         Ui.Run(Sub()
-                   Dim f As formXY = OpenXY()
+                   ' A BMP stores no resolution (0 dpi here); it opens all the same.
+                   Dim f As formXY = OpenXY(cImage:=MakeGraphImage(cName:="graph.bmp"))
                    Try
                        Assert.True(f.Visible)
                        Assert.Equal(200, iImageWidth)
                        Assert.Equal(150, iImageHeight)
+                       Dim bmpPixels As Bitmap = CType(Ui.GetValue(f, "bmpGetPixel"), Bitmap)
+                       Assert.Equal(Color.Black.ToArgb, bmpPixels.GetPixel(20, 100).ToArgb)
+                       Assert.Equal(Color.White.ToArgb, bmpPixels.GetPixel(100, 100).ToArgb)
                        Assert.Equal(1, f.ImagemanXYMain.Images.Count)
                        Assert.Contains("Tablet", f.Text)
                        ' The magnifier is centred on the crosshair in the middle of the image.
@@ -190,6 +196,22 @@ Public Class FormXYTests
                        CloseXY(f)
                    End Try
                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DemoSampleImageNotTheOriginalIsRefusedByTheDemoCheck()
+        Ui.Run(Sub()
+                   ' The blank placeholder of sample 3 (an 8-bit BMP with no stored resolution); the
+                   ' main window's start-up page, shown again as formXY closes, is just closed.
+                   Dim tModal As Timer = AnswerModals(Sub(fm) fm.Close())
+                   Dim f As formXY = OpenXY(cImage:=IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Demo-color.bmp"), iDemoImage:=3)
+                   tModal.Stop()
+                   CType(Ui.GetValue(MyForms(), "formMain"), formMain).Hide()
+                   Assert.False(f.Visible)
+                   CloseXY(f)
+               End Sub)
+        Assert.Contains(Ui.Answered, Function(a) a.StartsWith("Demo Image Error|"))
+        AssertNoError()
     End Sub
 
     <Fact>

@@ -5,16 +5,16 @@ Imports unscanit_7
 ' Modify Image (formModify) through its own menu handlers, on an image the test draws.
 Public Class ModifyTests
 
-    ' 40 x 20: left half red, right half white, one blue pixel at (2, 3).
+    ' 40 x 20: left half red, right half white, one blue pixel at (2, 3); a BMP, which stores no resolution.
     Private Shared Function DrawTestImage() As String
-        Dim cPath As String = Path.Combine(Ui.TempDir, "modify-in.png")
+        Dim cPath As String = Path.Combine(Ui.TempDir, "modify-in.bmp")
         Using bmp As New Bitmap(40, 20)
             Using g As Graphics = Graphics.FromImage(bmp)
                 g.Clear(Color.White)
                 g.FillRectangle(Brushes.Red, 0, 0, 20, 20)
             End Using
             bmp.SetPixel(2, 3, Color.Blue)
-            bmp.Save(cPath, ImageFormat.Png)
+            bmp.Save(cPath, ImageFormat.Bmp)
         End Using
         Return cPath
     End Function
