@@ -402,6 +402,10 @@ L0:
         DataGridViewXY.Cursor = Cursors.Default
         DataGridViewGel.Cursor = Cursors.Default
 
+        ' The pages that close from Shown do so before this dialog is activated; under Mono a Close
+        ' is then ignored while the modal form that opened it (formGel, formXY) has the keyboard
+        ' focus, so the dialog's result ends it.
+        Me.DialogResult = DialogResult.Cancel
         Me.Close()
 
         Exit Sub

@@ -54,8 +54,12 @@ Public Class GelAnalysisTests
         Return CInt(Math.Round(iPeak * (1 - Math.Abs(iOffset) / 12.0)))
     End Function
 
-    ''' <summary>Opens formGel (its default instance, as formMain does) on a test gel.</summary>
-    Private Shared Function OpenGel(ByVal cImage As String, ByVal iScanMode As Integer, Optional ByVal iBackCorrection As Integer = 1) As formGel
+    ''' <summary>
+    ''' Opens formGel (its default instance, as formMain does) on a test gel. Given actModal, it is
+    ''' opened modally as formMain opens it: actModal runs on each tick until it returns True, then
+    ''' formGel is hidden to end its dialog (a local exit: the main window stays hidden).
+    ''' </summary>
+    Private Shared Function OpenGel(ByVal cImage As String, ByVal iScanMode As Integer, Optional ByVal iBackCorrection As Integer = 1, Optional ByVal actModal As Func(Of formGel, Boolean) = Nothing) As formGel
         Ui.Invoke(Ui.GetValue(MyForms(), "formMain"), "SetDefaultValues")
         cProductKey = "Gel" : bDemo = False : bAnnualFlag = False
         cDigMode = "G" : cFileType = "G" : iBypass = 1 : iCancelFlag = 0
@@ -69,6 +73,18 @@ Public Class GelAnalysisTests
         iWindowLeft = 0 : iWindowTop = 0 : iWindowWidth = 1000 : iWindowHeight = 760 : iWindowState = 0
         iGelNum = 0
         Dim f As formGel = CType(Ui.GetValue(MyForms(), "formGel"), formGel)
+        If actModal IsNot Nothing Then
+            Dim t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   t.Stop()
+                                   If Not actModal(f) Then t.Start() : Exit Sub
+                                   Ui.SetValue(f, "iLocalExit", 1)
+                                   f.Hide()
+                               End Sub
+            t.Start()
+            f.ShowDialog()
+            Return f
+        End If
         f.Show()
         Ui.Pump(600)
         Return f
@@ -90,6 +106,16 @@ Public Class GelAnalysisTests
         Ui.Pump(50)
         Assert.Equal(x1, iGelBoxLeft(iGelNum))
         Assert.Equal(y2, iGelBoxBottom(iGelNum))
+    End Sub
+
+    ''' <summary>
+    ''' Gives a window the X keyboard focus, as the user's window manager does for the window the
+    ''' user types into (Enter ends the calibration); Mono's active form is the focused window.
+    ''' </summary>
+    Private Shared Sub KeyboardFocusOn(ByVal f As Form)
+        Dim tX11 As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11")
+        Dim oRevertToParent As Object = [Enum].ToObject(tX11.Assembly.GetType("System.Windows.Forms.RevertTo"), 2)
+        Ui.Invoke(tX11, "XSetInputFocus", Ui.GetValue(tX11, "DisplayHandle"), f.Handle, oRevertToParent, IntPtr.Zero)
     End Sub
 
     ''' <summary>No formGel error dialog was answered during the run.</summary>
@@ -682,6 +708,7 @@ Public Class GelAnalysisTests
                                    Dim tAnswer As Timer = Nothing
                                    If cValue IsNot Nothing Then
                                        tAnswer = AnswerModal(Function(frm As Form)
+                                                                 If TypeOf frm Is formGel Then Return False
                                                                  Dim tb As TextBox = AllControls(frm).OfType(Of TextBox)().FirstOrDefault()
                                                                  If tb Is Nothing Then Return False
                                                                  tb.Text = cValue
@@ -798,14 +825,22 @@ Public Class GelAnalysisTests
                    Dim cImage As String = MakeBandImage(300, 200, CalibrationPatches)
                    Dim cFile As String = IO.Path.Combine(Ui.TempDir, "h12calib.txt")
                    Dim t As Timer = DrawRegionsLater({{25, 125, 40, 140}, {75, 125, 90, 140}, {125, 125, 140, 140}, {175, 125, 190, 140}}, {"0", "70", "160", "250"})
-                   Dim f As formGel = OpenGel(cImage, 2, 6)
-                   t.Stop()
+                   ' Saved from the menu of formGel open as a dialog: no window may stay open over it.
+                   Dim cLeft As String = Nothing
+                   Dim f As formGel = OpenGel(cImage, 2, 6, Function(fg As formGel)
+                                                                If t.Enabled OrElse CBool(Ui.GetValue(fg, "bSetBackgroundFlag")) Then Return False
+                                                                KeyboardFocusOn(fg)
+                                                                Ui.FileAnswers.Enqueue(cFile)
+                                                                Ui.Click(fg.mnuGelSaveIntensityCalibrationData)
+                                                                Ui.Pump(200)
+                                                                cLeft = String.Join("|", Application.OpenForms.Cast(Of Form)().Where(Function(fm) fm.Visible AndAlso fm IsNot fg).Select(Function(fm) fm.Text)) & "|" & fg.Enabled
+                                                                Return True
+                                                            End Function)
                    Dim sA As Single = sCalibrateLSQA, sB As Single = sCalibrateLSQB, sC As Single = sCalibrateLSQC
                    Try
                        Assert.NotEqual(0.0!, sC)
-                       Ui.FileAnswers.Enqueue(cFile)
-                       Ui.Click(f.mnuGelSaveIntensityCalibrationData)
                        Assert.True(IO.File.Exists(cFile))
+                       Assert.Equal("|True", cLeft)
                    Finally
                        CloseGel(f)
                    End Try
