@@ -59,7 +59,7 @@ Public Class GelAnalysisTests
     ''' opened modally as formMain opens it: actModal runs on each tick until it returns True, then
     ''' formGel is hidden to end its dialog (a local exit: the main window stays hidden).
     ''' </summary>
-    Private Shared Function OpenGel(ByVal cImage As String, ByVal iScanMode As Integer, Optional ByVal iBackCorrection As Integer = 1, Optional ByVal actModal As Func(Of formGel, Boolean) = Nothing) As formGel
+    Private Shared Function OpenGel(ByVal cImage As String, ByVal iScanMode As Integer, Optional ByVal iBackCorrection As Integer = 1, Optional ByVal actModal As Func(Of formGel, Boolean) = Nothing, Optional ByVal iWidth As Integer = 1000, Optional ByVal iHeight As Integer = 760) As formGel
         Ui.Invoke(Ui.GetValue(MyForms(), "formMain"), "SetDefaultValues")
         cProductKey = "Gel" : bDemo = False : bAnnualFlag = False
         cDigMode = "G" : cFileType = "G" : iBypass = 1 : iCancelFlag = 0
@@ -70,7 +70,7 @@ Public Class GelAnalysisTests
         iGelAutoFindMode = 5 : sGelAutoFindThresh = 0.022 : iGelAutoFindPeakWidth = 15 : iMWCalcMethod = 1
         cGelModeText1 = If(iScanMode = 1, "Lane", "Segment") : cGelModeText2 = cGelModeText1 & "s"
         cGelModeText3 = If(iScanMode = 3, "Dot Blot", cGelModeText1) : cGelModeText4 = If(iScanMode = 3, "Dot Blot Segments", cGelModeText2)
-        iWindowLeft = 0 : iWindowTop = 0 : iWindowWidth = 1000 : iWindowHeight = 760 : iWindowState = 0
+        iWindowLeft = 0 : iWindowTop = 0 : iWindowWidth = iWidth : iWindowHeight = iHeight : iWindowState = 0
         iGelNum = 0
         Dim f As formGel = CType(Ui.GetValue(MyForms(), "formGel"), formGel)
         If actModal IsNot Nothing Then
@@ -96,8 +96,8 @@ Public Class GelAnalysisTests
         Dim sScale As Double = iPanelWidth / iImageWidth
         Dim iShiftX As Integer = CInt(Ui.GetValue(f, "iShiftPixelX"))
         Dim iShiftY As Integer = CInt(Ui.GetValue(f, "iShiftPixelY"))
-        Dim ptA As New Point(CInt(Math.Ceiling(x1 * sScale)) + iShiftX, CInt(Math.Ceiling(y1 * sScale)) + iShiftY)
-        Dim ptB As New Point(CInt(Math.Ceiling(x2 * sScale)) + iShiftX, CInt(Math.Ceiling(y2 * sScale)) + iShiftY)
+        Dim ptA As New Point(CInt(Math.Round(x1 * sScale)) + iShiftX, CInt(Math.Round(y1 * sScale)) + iShiftY)
+        Dim ptB As New Point(CInt(Math.Round(x2 * sScale)) + iShiftX, CInt(Math.Round(y2 * sScale)) + iShiftY)
         Ui.Invoke(pb, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, ptA.X, ptA.Y, 0))
         Ui.Invoke(pb, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, ptA.X, ptA.Y, 0))
         Ui.Invoke(pb, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, (ptA.X + ptB.X) \ 2, (ptA.Y + ptB.Y) \ 2, 0))
@@ -306,9 +306,9 @@ Public Class GelAnalysisTests
     Private Shared ReadOnly LaneBands As Integer(,) = {{45, 75, 70, 200}, {45, 75, 150, 120}, {145, 175, 110, 180}}
 
     ''' <summary>Opens a lane gel, draws both lanes and analyzes them into the density profile of lane 1.</summary>
-    Private Shared Function LaneProfiles(ByRef cImage As String) As formGel
+    Private Shared Function LaneProfiles(ByRef cImage As String, Optional ByVal iWidth As Integer = 1000, Optional ByVal iHeight As Integer = 760) As formGel
         cImage = MakeLaneImage(LaneBands)
-        Dim f As formGel = OpenGel(cImage, 1)
+        Dim f As formGel = OpenGel(cImage, 1, iWidth:=iWidth, iHeight:=iHeight)
         DrawBox(f, 40, 20, 80, 220)
         DrawBox(f, 140, 20, 180, 220)
         Ui.Click(f.ButtonGelAnalyze)
@@ -355,9 +355,18 @@ Public Class GelAnalysisTests
     Public Sub LaneProfilesFindTheBandsQuantifyThemAndGiveTheResults()
         Ui.Run(Sub()
                    Dim cImage As String = Nothing
-                   Dim f As formGel = LaneProfiles(cImage)
+                   ' The main window's default size (800 x 600).
+                   Dim f As formGel = LaneProfiles(cImage, 800, 600)
+                   ' Every button a toolbar shows lies inside it.
+                   Dim AssertButtonsInside As Action(Of Panel) = Sub(p)
+                                                                    Assert.True(p.Visible, p.Name)
+                                                                    For Each b As Button In p.Controls.OfType(Of Button)().Where(Function(c) c.Visible)
+                                                                        Assert.True(p.ClientRectangle.Contains(b.Bounds), b.Name & " " & b.Bounds.ToString())
+                                                                    Next
+                                                                End Sub
                    Try
                        Assert.True(f.PanelDensityMain.Visible)
+                       AssertButtonsInside(f.PanelGelToolsDensity)
                        Assert.Equal(1, CInt(Ui.GetValue(f, "iSegBoxIndex")))
                        Assert.Equal(200, CType(Ui.GetValue(f, "iDensityLaneN"), Integer())(1))
                        Assert.Equal(2, Peaks(f))
@@ -367,6 +376,10 @@ Public Class GelAnalysisTests
                        Assert.Equal(138, RowAt(f, Baseline(f, 2).X1))
                        Assert.Equal(162, RowAt(f, Baseline(f, 2).X2))
                        Ui.Click(f.ButtonDensityQuantify)
+                       ' The peak and area rows of the quantified profile show inside the panel, above the toolbar.
+                       Assert.True(f.PictureBoxDensityAreaLabels.Visible)
+                       Assert.InRange(f.PictureBoxDensityAreaLabels.Bottom, f.PictureBoxDensityPeakLabels.Bottom, f.PanelDensityMain.ClientSize.Height)
+                       Assert.True(f.PanelDensityMain.Bottom <= f.PanelGelToolsDensity.Top)
                        Ui.Click(f.ButtonDensityQuantify)
                        Assert.Equal(2, CInt(Ui.GetValue(f, "iSegBoxIndex")))
                        Assert.Equal(1, Peaks(f))
@@ -376,6 +389,7 @@ Public Class GelAnalysisTests
                        Ui.Click(f.ButtonDensityQuantify)
                        Assert.Equal(30, iGelProgressFlag)
                        Assert.Equal(3, iGelNum)
+                       AssertButtonsInside(f.PanelGelToolsResults)
                        Dim iTotals() As Integer = {BandTotal(cImage, 41, 80, 58, 82), BandTotal(cImage, 41, 80, 138, 162), BandTotal(cImage, 141, 180, 98, 122)}
                        Assert.Equal(31 * 2400, iTotals(0))
                        Dim cNames() As String = {"1-1", "1-2", "2-1"}
@@ -518,6 +532,10 @@ Public Class GelAnalysisTests
                        Ui.Click(f.ButtonDensityDelete)
                        t.Stop()
                        Ui.Click(f.ButtonDensityQuantify)
+                       ' The peak and area rows of the quantified profile show inside the panel, above the toolbar.
+                       Assert.True(f.PictureBoxDensityAreaLabels.Visible)
+                       Assert.InRange(f.PictureBoxDensityAreaLabels.Bottom, f.PictureBoxDensityPeakLabels.Bottom, f.PanelDensityMain.ClientSize.Height)
+                       Assert.True(f.PanelDensityMain.Bottom <= f.PanelGelToolsDensity.Top)
                        Ui.Click(f.ButtonDensityQuantify)
                        Assert.Equal(2, CInt(Ui.GetValue(f, "iSegBoxIndex")))
                        Ui.Click(f.ButtonDensityStep)
