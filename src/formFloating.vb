@@ -57,6 +57,32 @@ Public Class formFloating
 
     End Sub
 
+    ''' <summary>
+    ''' Under Mono, a window its owner lets go (formXYSetup or formGelSetup disposed) is moved
+    ''' into a hidden holder window, where a later Show leaves it off screen. It is disposed with
+    ''' its owner as on Windows, so the next formFloating is a new window on the desktop.
+    ''' </summary>
+    Private Sub formFloating_ParentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ParentChanged
+        If Me.Parent Is Nothing Then Me.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Shown from a dialog's Shown (formXY, formGel), the tutorial is disabled by Mono as that
+    ''' dialog's modal loop starts. Each new step arms EnableWhenIdle, which enables it again at the
+    ''' first idle moment with no other dialog over its owner, as on Windows.
+    ''' </summary>
+    Private Sub LabelDemoTutorial_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelDemoTutorial.TextChanged
+        RemoveHandler Application.Idle, AddressOf EnableWhenIdle
+        AddHandler Application.Idle, AddressOf EnableWhenIdle
+    End Sub
+
+    Private Sub EnableWhenIdle(ByVal sender As Object, ByVal e As System.EventArgs)
+        If Me.Owner IsNot Nothing AndAlso Not Me.Owner.Enabled Then Exit Sub
+        RemoveHandler Application.Idle, AddressOf EnableWhenIdle
+        Me.Enabled = False
+        Me.Enabled = True
+    End Sub
+
     Private Sub ButtonTutorialShowMe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonTutorialShowMe.Click
 
         'set view

@@ -664,30 +664,56 @@ Public Class FormXYTests
                                                               Ui.Invoke(fm, "CloseFormXYSetup")
                                                           End If
                                                       End Sub)
+                   ' formXY opens as a dialog, as formMain opens it. The checks run in its loop, at
+                   ' the second idle moment after the tutorial became formXY's (the first is the
+                   ' tutorial's own).
+                   Dim iIdle As Integer = 0
+                   Dim errCheck As Exception = Nothing
+                   Dim checks As EventHandler = Nothing
+                   checks = Sub(sender, e)
+                                If Tutorial().Owner IsNot f Then Exit Sub
+                                iIdle += 1
+                                If iIdle < 2 Then Exit Sub
+                                RemoveHandler Application.Idle, checks
+                                Try
+                                    CheckTutorialBesideFormXY(f)
+                                Catch ex As Exception
+                                    errCheck = ex
+                                End Try
+                                Ui.SetValue(f, "iLocalExit", 1)
+                                f.Hide()
+                            End Sub
+                   AddHandler Application.Idle, checks
                    Try
-                       f.Show()
-                       Ui.Pump(1500)
-                       Dim fTut As formFloating = Tutorial()
-                       Assert.True(fTut.Visible)
-                       Assert.Equal("Demo Graph Tutorial", fTut.Text)
-                       ' Beside the form (right of it when it fits, else left, else at the screen's right edge), on the screen.
-                       Dim rScreen As Rectangle = Screen.FromControl(f).WorkingArea
-                       Dim iLeft As Integer = If(f.Right + fTut.Width <= rScreen.Right, f.Right, If(f.Left - fTut.Width >= rScreen.Left, f.Left - fTut.Width, rScreen.Right - fTut.Width))
-                       Assert.Equal(New Point(iLeft, Math.Max(rScreen.Top, Math.Min(f.Top, rScreen.Bottom - fTut.Height))), fTut.Location)
-                       Assert.Contains("Xmin Setup Icon", fTut.LabelDemoTutorial.Text)
-                       Assert.True(fTut.ButtonTutorialShowMeAll.Visible)
-                       Ui.Click(f.tbrXYView100)
-                       qInputs.Enqueue("0")
-                       DragIcon(f, f.IconXmin, 20, 130)
-                       Assert.Contains("Xmax Setup Icon", fTut.LabelDemoTutorial.Text)
-                       Ui.Click(fTut.ButtonTutorialShowMeAll)
-                       Assert.Contains(Ui.Answered, Function(a) a.StartsWith("Show Me|"))
-                       AssertNoError()
+                       f.ShowDialog()
                    Finally
+                       RemoveHandler Application.Idle, checks
                        tModal.Stop()
                        CloseXY(f)
                    End Try
+                   If errCheck IsNot Nothing Then Throw errCheck
                End Sub)
+    End Sub
+
+    Private Shared Sub CheckTutorialBesideFormXY(ByVal f As formXY)
+        Dim fTut As formFloating = Tutorial()
+        Assert.True(fTut.Visible, "visible")
+        Assert.Equal("Demo Graph Tutorial", fTut.Text)
+        ' On the screen, where the mouse reaches it, beside the form (right of it when it fits,
+        ' else left, else at the screen's right edge).
+        Assert.True(OnScreenForMouse(fTut), "on screen")
+        Dim rScreen As Rectangle = Screen.FromControl(f).WorkingArea
+        Dim iLeft As Integer = If(f.Right + fTut.Width <= rScreen.Right, f.Right, If(f.Left - fTut.Width >= rScreen.Left, f.Left - fTut.Width, rScreen.Right - fTut.Width))
+        Assert.Equal(New Point(iLeft, Math.Max(rScreen.Top, Math.Min(f.Top, rScreen.Bottom - fTut.Height))), fTut.Location)
+        Assert.Contains("Xmin Setup Icon", fTut.LabelDemoTutorial.Text)
+        Assert.True(fTut.ButtonTutorialShowMeAll.Visible, "Show Me All")
+        Ui.Click(f.tbrXYView100)
+        qInputs.Enqueue("0")
+        DragIcon(f, f.IconXmin, 20, 130)
+        Assert.Contains("Xmax Setup Icon", fTut.LabelDemoTutorial.Text)
+        Ui.Click(fTut.ButtonTutorialShowMeAll)
+        Assert.Contains(Ui.Answered, Function(a) a.StartsWith("Show Me|"))
+        AssertNoError()
     End Sub
 
     <Fact>

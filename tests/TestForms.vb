@@ -50,6 +50,18 @@ Public Module TestForms
         iGelNum = 0
     End Sub
 
+    ''' <summary>
+    ''' Whether a form's window is on screen for the mouse, as the X server and Mono see it: mapped
+    ''' with all its parents (not just Visible) and taking input.
+    ''' </summary>
+    Public Function OnScreenForMouse(ByVal fm As Form) As Boolean
+        Dim tX11 As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11")
+        Dim args() As Object = {Ui.GetValue(tX11, "DisplayHandle"), fm.Handle, Activator.CreateInstance(tX11.Assembly.GetType("System.Windows.Forms.XWindowAttributes"))}
+        Ui.Invoke(tX11, "XGetWindowAttributes", args)
+        ' map_state: 0 unmapped, 1 unviewable (a parent window is unmapped), 2 viewable.
+        Return CInt(Ui.GetValue(args(2), "map_state")) = 2 AndAlso CBool(Ui.Invoke(tX11.Assembly.GetType("System.Windows.Forms.XplatUI"), "IsEnabled", fm.Handle))
+    End Function
+
     Public Function MyForms() As Object
         Return Ui.GetValue(GetType(formMain).Assembly.GetType("unscanit_7.My.MyProject"), "Forms")
     End Function
