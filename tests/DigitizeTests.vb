@@ -181,6 +181,41 @@ Public Class DigitizeTests
         Ui.Invoke(f.PictureBoxXYMain, cEvent, New MouseEventArgs(button, If(cEvent = "OnMouseMove", 0, 1), pt.X, pt.Y, 0))
     End Sub
 
+    <Runtime.InteropServices.StructLayout(Runtime.InteropServices.LayoutKind.Sequential)>
+    Private Structure XButtonEvent
+        Public type As Integer
+        Public serial As IntPtr
+        Public send_event As Integer
+        Public display, window, root, subwindow, time As IntPtr
+        Public x, y, x_root, y_root, state, button, same_screen As Integer
+        <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.ByValArray, SizeConst:=16)> Public pad() As IntPtr
+    End Structure
+
+    <Runtime.InteropServices.DllImport("libX11.so.6")>
+    Private Shared Function XSendEvent(ByVal display As IntPtr, ByVal w As IntPtr, ByVal propagate As Boolean, ByVal mask As IntPtr, ByRef ev As XButtonEvent) As Integer
+    End Function
+
+    ''' <summary>
+    ''' A right-click at an image pixel as the X server delivers the user's click: the pointer moves
+    ''' there and the press and release go to the window under it (a setup icon lying there is
+    ''' disabled while digitizing).
+    ''' </summary>
+    Private Shared Sub XRightClick(ByVal f As formXY, ByVal x As Double, ByVal y As Double)
+        Dim pt As Point = PanelPoint(f, x, y)
+        Dim ptScreen As Point = f.PictureBoxXYMain.PointToScreen(pt)
+        Cursor.Position = ptScreen
+        Dim ctl As Control = If(f.PictureBoxXYMain.GetChildAtPoint(pt, GetChildAtPointSkip.Invisible), f.PictureBoxXYMain)
+        Dim ptIn As Point = ctl.PointToClient(ptScreen)
+        Dim tX11 As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11")
+        Dim ev As New XButtonEvent With {.display = CType(Ui.GetValue(tX11, "DisplayHandle"), IntPtr), .window = ctl.Handle, .send_event = 1,
+                                         .x = ptIn.X, .y = ptIn.Y, .x_root = ptScreen.X, .y_root = ptScreen.Y, .button = 3, .same_screen = 1}
+        For Each iType As Integer In {4, 5}
+            ev.type = iType
+            XSendEvent(ev.display, ev.window, False, IntPtr.Zero, ev)
+        Next
+        Ui.Invoke(tX11, "XFlush", ev.display)
+    End Sub
+
     ''' <summary>No formXY error dialog was answered during the run.</summary>
     Private Shared Sub AssertNoErrors()
         Assert.DoesNotContain(Ui.Answered, Function(c As String) c.Contains("formXY: "))
@@ -434,11 +469,15 @@ Public Class DigitizeTests
     <Fact>
     Public Sub SymbolSearchCentresTheManualPointOnTheSymbol()
         Ui.Run(Sub()
-                   Dim f As formXY = OpenXY(MakeImage(False, {New Point(80, 120)}), 4, 9, Sub() iXYManualMethod = 3)
+                   ' The Color icon lies on the symbol, so the first click is made on it, as the user's is.
+                   Dim f As formXY = OpenXY(MakeImage(False, {New Point(80, 120)}), 4, 9, Sub()
+                                                                                             iXYManualMethod = 3
+                                                                                             iXPosColor = 80 : iYPosColor = 120
+                                                                                         End Sub)
                    Try
                        Dim iNumEmpty As Integer = -1
                        Digitize(f,
-                                S(Function() f.ButtonXYDigitize.Text = "Digitize Point", Sub() Mouse(f, "OnMouseDown", MouseButtons.Right, 83, 118)),
+                                S(Function() f.ButtonXYDigitize.Text = "Digitize Point", Sub() XRightClick(f, 83, 118)),
                                 S(Function() iXYNum = 1, Sub() Mouse(f, "OnMouseDown", MouseButtons.Right, 200, 150)),
                                 S(Function() Ui.Answered.Any(Function(c) c.StartsWith("Symbol Search")), Sub()
                                                                                                             iNumEmpty = iXYNum
