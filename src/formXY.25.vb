@@ -136,8 +136,9 @@ ErrorHandler:
 
         ' Mono hands a click on a disabled child (a setup icon while digitizing, the search box)
         ' on to the picture with the child's own coordinates; it is taken where it was made.
-        Dim ctlUnder As Control = PictureBoxXYMain.GetChildAtPoint(PictureBoxXYMain.PointToClient(Control.MousePosition), GetChildAtPointSkip.Invisible)
-        If ctlUnder IsNot Nothing AndAlso Not ctlUnder.Enabled AndAlso ctlUnder.PointToClient(Control.MousePosition) = e.Location Then _
+        Dim ptPointer As Point = Control.MousePosition
+        Dim ctlUnder As Control = PictureBoxXYMain.GetChildAtPoint(PictureBoxXYMain.PointToClient(ptPointer), GetChildAtPointSkip.Invisible)
+        If ctlUnder IsNot Nothing AndAlso Not ctlUnder.Enabled AndAlso ctlUnder.PointToClient(ptPointer) = e.Location Then _
             e = New MouseEventArgs(e.Button, e.Clicks, e.X + ctlUnder.Left, e.Y + ctlUnder.Top, e.Delta)
 
         If e.X > iPanelWidth Or e.X < 0 Then Exit Sub

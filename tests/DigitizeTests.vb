@@ -206,14 +206,13 @@ Public Class DigitizeTests
         Cursor.Position = ptScreen
         Dim ctl As Control = If(f.PictureBoxXYMain.GetChildAtPoint(pt, GetChildAtPointSkip.Invisible), f.PictureBoxXYMain)
         Dim ptIn As Point = ctl.PointToClient(ptScreen)
-        Dim tX11 As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11")
-        Dim ev As New XButtonEvent With {.display = CType(Ui.GetValue(tX11, "DisplayHandle"), IntPtr), .window = ctl.Handle, .send_event = 1,
+        Dim ev As New XButtonEvent With {.display = CType(Ui.GetValue(X11Driver, "DisplayHandle"), IntPtr), .window = ctl.Handle, .send_event = 1,
                                          .x = ptIn.X, .y = ptIn.Y, .x_root = ptScreen.X, .y_root = ptScreen.Y, .button = 3, .same_screen = 1}
         For Each iType As Integer In {4, 5}
             ev.type = iType
             XSendEvent(ev.display, ev.window, False, IntPtr.Zero, ev)
         Next
-        Ui.Invoke(tX11, "XFlush", ev.display)
+        Ui.Invoke(X11Driver, "XFlush", ev.display)
     End Sub
 
     ''' <summary>No formXY error dialog was answered during the run.</summary>

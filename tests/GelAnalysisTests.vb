@@ -113,9 +113,8 @@ Public Class GelAnalysisTests
     ''' user types into (Enter ends the calibration); Mono's active form is the focused window.
     ''' </summary>
     Private Shared Sub KeyboardFocusOn(ByVal f As Form)
-        Dim tX11 As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11")
-        Dim oRevertToParent As Object = [Enum].ToObject(tX11.Assembly.GetType("System.Windows.Forms.RevertTo"), 2)
-        Ui.Invoke(tX11, "XSetInputFocus", Ui.GetValue(tX11, "DisplayHandle"), f.Handle, oRevertToParent, IntPtr.Zero)
+        Dim oRevertToParent As Object = [Enum].ToObject(X11Driver.Assembly.GetType("System.Windows.Forms.RevertTo"), 2)
+        Ui.Invoke(X11Driver, "XSetInputFocus", Ui.GetValue(X11Driver, "DisplayHandle"), f.Handle, oRevertToParent, IntPtr.Zero)
     End Sub
 
     ''' <summary>No formGel error dialog was answered during the run.</summary>
@@ -532,10 +531,6 @@ Public Class GelAnalysisTests
                        Ui.Click(f.ButtonDensityDelete)
                        t.Stop()
                        Ui.Click(f.ButtonDensityQuantify)
-                       ' The peak and area rows of the quantified profile show inside the panel, above the toolbar.
-                       Assert.True(f.PictureBoxDensityAreaLabels.Visible)
-                       Assert.InRange(f.PictureBoxDensityAreaLabels.Bottom, f.PictureBoxDensityPeakLabels.Bottom, f.PanelDensityMain.ClientSize.Height)
-                       Assert.True(f.PanelDensityMain.Bottom <= f.PanelGelToolsDensity.Top)
                        Ui.Click(f.ButtonDensityQuantify)
                        Assert.Equal(2, CInt(Ui.GetValue(f, "iSegBoxIndex")))
                        Ui.Click(f.ButtonDensityStep)

@@ -50,16 +50,18 @@ Public Module TestForms
         iGelNum = 0
     End Sub
 
+    ''' <summary>Mono's X11 driver (internal), whose display connection and X calls the tests reach.</summary>
+    Public ReadOnly X11Driver As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11")
+
     ''' <summary>
     ''' Whether a form's window is on screen for the mouse, as the X server and Mono see it: mapped
     ''' with all its parents (not just Visible) and taking input.
     ''' </summary>
     Public Function OnScreenForMouse(ByVal fm As Form) As Boolean
-        Dim tX11 As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11")
-        Dim args() As Object = {Ui.GetValue(tX11, "DisplayHandle"), fm.Handle, Activator.CreateInstance(tX11.Assembly.GetType("System.Windows.Forms.XWindowAttributes"))}
-        Ui.Invoke(tX11, "XGetWindowAttributes", args)
+        Dim args() As Object = {Ui.GetValue(X11Driver, "DisplayHandle"), fm.Handle, Activator.CreateInstance(X11Driver.Assembly.GetType("System.Windows.Forms.XWindowAttributes"))}
+        Ui.Invoke(X11Driver, "XGetWindowAttributes", args)
         ' map_state: 0 unmapped, 1 unviewable (a parent window is unmapped), 2 viewable.
-        Return CInt(Ui.GetValue(args(2), "map_state")) = 2 AndAlso CBool(Ui.Invoke(tX11.Assembly.GetType("System.Windows.Forms.XplatUI"), "IsEnabled", fm.Handle))
+        Return CInt(Ui.GetValue(args(2), "map_state")) = 2 AndAlso CBool(Ui.Invoke(X11Driver.Assembly.GetType("System.Windows.Forms.XplatUI"), "IsEnabled", fm.Handle))
     End Function
 
     Public Function MyForms() As Object
