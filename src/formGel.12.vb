@@ -132,6 +132,8 @@ ErrorHandler:
             'Check for "special cases" for Demo Images...
             If bDemo = True And iGelDemoImage > 0 Then
                 Call DSDemoCheck()
+                ' A refused image has closed the form (CloseFormGel sets iLocalExit): the set-up stops.
+                If iLocalExit = 1 Then Exit Sub
             End If
 
             'Check about having part of the image off the panel window...

@@ -125,6 +125,56 @@ Public Class GelSetupTests
         Assert.Equal({"Sample Gel Images - Help|Segment Analysis"}, lNotes.ToArray())
     End Sub
 
+    <Fact>
+    Public Sub DemoSampleRefusedInFormGel_EndsAnalyzeGelAndItsTutorial()
+        Dim bStuck As Boolean = False
+        Dim formTutorial As Form = Nothing
+        RunGel(Sub()
+                   ' Sample gel 2 and each page's OK, as the user takes them, from the main window (on its
+                   ' start page the user picks the main menu).
+                   Dim tPages As Timer = AnswerModal(Function(frm As Form)
+                                                         Dim fs = TryCast(frm, unscanit_7.formGelSetup)
+                                                         If fs IsNot Nothing AndAlso fs.PanelGelDemoSetup.Visible Then
+                                                             Ui.Click(fs.ButtonGelDemoSetup2) : Ui.Click(fs.ButtonGelDemoSetupOK)
+                                                             ' The sample lies beside the program, not beside the test runner.
+                                                             G.cImageNameGel = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Demo-gel-segments.jpg")
+                                                         End If
+                                                         If fs IsNot Nothing AndAlso fs.PanelGelSetupMode.Visible Then Ui.Click(fs.ButtonGelSetupModeOK)
+                                                         If fs IsNot Nothing AndAlso fs.PanelGelSetupOptions.Visible Then Ui.Click(fs.ButtonGelSetupOptionsOK)
+                                                         If TypeOf frm Is unscanit_7.formSplash Then G.iStartupChoice = 3 : frm.Close()
+                                                         Return False
+                                                     End Function)
+                   ' Should formGel's dialog still run 3 s after the refusal, its wait is ended as Exit ends it.
+                   Dim dtRefused As DateTime = DateTime.MaxValue
+                   Dim tStuck As New Timer With {.Interval = 500}
+                   AddHandler tStuck.Tick, Sub()
+                                               Dim fg As Form = CType(Ui.GetValue(MyForms(), "m_formGel"), Form)
+                                               If fg Is Nothing OrElse Not fg.Modal Then Exit Sub
+                                               If dtRefused = DateTime.MaxValue AndAlso Ui.Answered.Any(Function(c) c.StartsWith("Demo Image Error")) Then dtRefused = DateTime.Now
+                                               If (DateTime.Now - dtRefused).TotalSeconds < 3 Then Exit Sub
+                                               bStuck = True
+                                               Ui.SetValue(fg, "iLocalExit", 1) : G.iKKFlag = 1
+                                           End Sub
+                   Dim fMain As Form = CType(Ui.GetValue(MyForms(), "formMain"), Form)
+                   Try
+                       fMain.Show()
+                       Ui.Pump(1500)
+                       GelDemoState()
+                       tStuck.Start()
+                       Ui.Invoke(fMain, "mnuMainAnalyzeGel_Click", Nothing, EventArgs.Empty)
+                       Ui.Pump(200)
+                       formTutorial = CType(Ui.GetValue(MyForms(), "m_formFloating"), Form)
+                   Finally
+                       tPages.Stop()
+                       tStuck.Stop()
+                       fMain.Hide()
+                   End Try
+               End Sub)
+        Assert.Contains(Ui.Answered, Function(c) c.StartsWith("Demo Image Error"))
+        Assert.False(bStuck, "formGel's dialog still ran after the refusal")
+        Assert.False(formTutorial.Visible, "the tutorial stayed on screen")
+    End Sub
+
     ' ---------------------------------------------------------------- mode page
 
     <Fact>
