@@ -319,9 +319,10 @@ Partial Public Class formXY
 
         If iXYAngleUnits = 1 Then
 
-            ' Xmax comes from the icon with the smaller horizontal offset from the origin. Ymax
-            ' comes from the one with the smaller vertical offset.
-            If Math.Abs(iXPosRTheta1 - iXPosOrigin) < Math.Abs(iXPosRTheta2 - iXPosOrigin) Then
+            ' Xmax comes from the icon with the larger horizontal offset from the origin, Ymax
+            ' from the one with the larger vertical offset, so an icon on the 90 or 0 degree axis
+            ' (no offset along that scale) does not give a scale of zero length.
+            If Math.Abs(iXPosRTheta1 - iXPosOrigin) > Math.Abs(iXPosRTheta2 - iXPosOrigin) Then
                 If sYValRTheta1 <> 90 And sYValRTheta1 <> 270 Then
                     ' 57.2957795 is degrees per radian. The tangent is skipped at 90 and 270,
                     ' where it has no finite value.
@@ -340,7 +341,7 @@ Partial Public Class formXY
                 iYPosXmax = iYPosRTheta2
                 sXValXmax = sXValRTheta2 * Math.Cos((sYValRTheta2 - sThetaDegrees * sTangent) / 57.2957795)
             End If
-            If Math.Abs(iYPosRTheta1 - iYPosOrigin) < Math.Abs(iYPosRTheta2 - iYPosOrigin) Then
+            If Math.Abs(iYPosRTheta1 - iYPosOrigin) > Math.Abs(iYPosRTheta2 - iYPosOrigin) Then
                 If sYValRTheta1 <> 0 And sYValRTheta1 <> 180 Then
                     sTangent = Math.Abs(Math.Tan((sYValRTheta1 - 90) / 57.2957795))
                 End If
@@ -360,7 +361,7 @@ Partial Public Class formXY
 
         If iXYAngleUnits = 2 Then
 
-            If Math.Abs(iXPosRTheta1 - iXPosOrigin) < Math.Abs(iXPosRTheta2 - iXPosOrigin) Then
+            If Math.Abs(iXPosRTheta1 - iXPosOrigin) > Math.Abs(iXPosRTheta2 - iXPosOrigin) Then
                 ' Radian angles are compared after rounding to two decimals. Any angle that rounds
                 ' to 1.57 or 4.71 (about pi/2 or 3pi/2) skips the tangent.
                 If sYValRTheta1.ToString("0.00") <> "1.57" And sYValRTheta1.ToString("0.00") <> "4.71" Then
@@ -377,7 +378,7 @@ Partial Public Class formXY
                 iYPosXmax = iYPosRTheta2
                 sXValXmax = sXValRTheta2 * Math.Cos(sYValRTheta2 - (sThetaRadians * sTangent))
             End If
-            If Math.Abs(iYPosRTheta1 - iYPosOrigin) < Math.Abs(iYPosRTheta2 - iYPosOrigin) Then
+            If Math.Abs(iYPosRTheta1 - iYPosOrigin) > Math.Abs(iYPosRTheta2 - iYPosOrigin) Then
                 If sYValRTheta1 <> 0 And sYValRTheta1.ToString("0.00") <> "3.14" Then
                     sTangent = Math.Abs(Math.Tan(sYValRTheta1 - 1.570796))
                 End If

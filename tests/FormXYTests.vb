@@ -418,26 +418,32 @@ Public Class FormXYTests
                End Sub)
     End Sub
 
-    <Fact>
-    Public Sub PolarTabletGivesRadiusAndAngleFromOriginAndTwoKnownPoints()
+    ''' <summary>
+    ''' Known points (r = 5) at 20 pixels per unit from the origin (40, 130): off the axes at 36.87
+    ''' and 53.13 degrees, or on the 0 and 90 degree axes, where each scale takes the icon with an
+    ''' offset along it. The click at (140, 30) is x = 5, y = 5 either way: r = 7.071 at 45 degrees.
+    ''' </summary>
+    <Theory>
+    <InlineData(120, 70, "36.8699", 100, 50, "53.1301")>
+    <InlineData(140, 130, "0", 40, 30, "90")>
+    Public Sub PolarTabletGivesRadiusAndAngleFromOriginAndTwoKnownPoints(ByVal x1 As Integer, ByVal y1 As Integer, ByVal cAngle1 As String, ByVal x2 As Integer, ByVal y2 As Integer, ByVal cAngle2 As String)
         Ui.Run(Sub()
                    Dim f As formXY = OpenXY(10, 5)
                    Try
                        Assert.True(f.IconOrigin.Visible And f.IconRTheta1.Visible And f.IconRTheta2.Visible)
                        Assert.False(f.IconXmin.Visible)
                        Ui.Click(f.tbrXYView100)
-                       ' (r, angle) = (5, 36.87) and (5, 53.13) at 20 pixels per unit from the origin (40, 130).
-                       qInputs.Enqueue("5") : qInputs.Enqueue("36.8699") : qInputs.Enqueue("5") : qInputs.Enqueue("53.1301")
+                       qInputs.Enqueue("5") : qInputs.Enqueue(cAngle1) : qInputs.Enqueue("5") : qInputs.Enqueue(cAngle2)
                        Dim t As Timer = AnswerModals()
                        Try
                            DragIcon(f, f.IconOrigin, 40, 130)
-                           DragIcon(f, f.IconRTheta1, 120, 70)
-                           DragIcon(f, f.IconRTheta2, 100, 50)
+                           DragIcon(f, f.IconRTheta1, x1, y1)
+                           DragIcon(f, f.IconRTheta2, x2, y2)
                        Finally
                            t.Stop()
                        End Try
                        Assert.Equal(5.0!, sXValRTheta1)
-                       Assert.Equal(53.1301!, sYValRTheta2)
+                       Assert.Equal(CSng(cAngle2), sYValRTheta2)
                        DigitizeByClicks(f, Sub(fm)
                                                iMessageReturnFlag1 = 0
                                                fm.Close()
