@@ -1809,7 +1809,6 @@ Partial Class formXYSetup
         'LabelDashedMethod
         '
         Me.LabelDashedMethod.AutoSize = True
-        Me.LabelDashedMethod.Enabled = False
         Me.LabelDashedMethod.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LabelDashedMethod.ForeColor = System.Drawing.Color.Navy
         Me.LabelDashedMethod.Location = New System.Drawing.Point(60, 52)
@@ -1820,7 +1819,6 @@ Partial Class formXYSetup
         '
         'TextBoxDashedMethod
         '
-        Me.TextBoxDashedMethod.Enabled = False
         Me.TextBoxDashedMethod.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TextBoxDashedMethod.Location = New System.Drawing.Point(238, 48)
         Me.TextBoxDashedMethod.Name = "TextBoxDashedMethod"
@@ -1973,7 +1971,6 @@ Partial Class formXYSetup
         'LabelContourMethod
         '
         Me.LabelContourMethod.AutoSize = True
-        Me.LabelContourMethod.Enabled = False
         Me.LabelContourMethod.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LabelContourMethod.ForeColor = System.Drawing.Color.Navy
         Me.LabelContourMethod.Location = New System.Drawing.Point(60, 52)
@@ -1984,7 +1981,6 @@ Partial Class formXYSetup
         '
         'TextBoxContourMethod
         '
-        Me.TextBoxContourMethod.Enabled = False
         Me.TextBoxContourMethod.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TextBoxContourMethod.Location = New System.Drawing.Point(238, 48)
         Me.TextBoxContourMethod.Name = "TextBoxContourMethod"

@@ -237,19 +237,31 @@ Public Class XYSetupTests
               End Sub)
     End Sub
 
-    <Fact>
-    Public Sub OptionsPage_DashedWindowLargerThanHalfTheImage_IsRefused()
+    ''' <summary>
+    ''' The Vertical Search Window box of the Dashed/Dotted Line (5) and Contour Plot (6) options can
+    ''' be typed into; 0 and more than half the 800 x 600 image are refused, 40 is stored by OK.
+    ''' </summary>
+    <Theory>
+    <InlineData(5)>
+    <InlineData(6)>
+    Public Sub OptionsPage_VerticalSearchWindow_IsEditable_RefusesOutOfRange_OKStoresIt(ByVal iMode As Integer)
         RunXY(Sub()
-                  Dim f = ShowOptions(5)
-                  Assert.True(f.GroupBoxDashedMethod.Visible)
-                  f.TextBoxDashedMethod.Text = "301"
+                  Dim f = ShowOptions(iMode)
+                  Dim tb As TextBox = If(iMode = 5, f.TextBoxDashedMethod, f.TextBoxContourMethod)
+                  Assert.True(tb.Enabled And If(iMode = 5, f.LabelDashedMethod, f.LabelContourMethod).Enabled)
+                  For Each cValue As String In {"0", "301"}
+                      tb.Text = cValue
+                      Ui.Click(f.ButtonXYSetupOptionsOK)
+                      Ui.Pump(100)
+                      Assert.Equal("25", tb.Text)
+                      Assert.True(f.Visible)
+                  Next
+                  Assert.Equal(2, Ui.Answered.Where(Function(c) c.StartsWith("Vertical Search Window|")).Count())
+                  tb.Text = "40"
                   Ui.Click(f.ButtonXYSetupOptionsOK)
                   Ui.Pump(100)
-                  Assert.Contains(Ui.Answered, Function(c) c.StartsWith("Vertical Search Window|"))
-                  Assert.Equal("25", f.TextBoxDashedMethod.Text)
-                  Assert.Equal(25, G.iXYDashedVertWindow)
-                  Assert.True(f.Visible)
-                  f.Close()
+                  Assert.Equal(40, G.iXYDashedVertWindow)
+                  Assert.False(f.Visible)
               End Sub)
     End Sub
 
