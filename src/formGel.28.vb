@@ -107,6 +107,8 @@ ErrorHandler:
         If e.Button = Windows.Forms.MouseButtons.Right Then iMouseButton = 2
 
         If bDensityResolveFlag Then
+            ' A press on a Gaussian peak box (disabled) is taken where it was made.
+            e = MouseEventWhereMade(PictureBoxDensityMain, e)
             DSDensityResolveMouseDown(e.X, e.Y, iMouseButton)
             Exit Sub
         End If

@@ -134,12 +134,9 @@ ErrorHandler:
         If e.Button = Windows.Forms.MouseButtons.Left = True Then iMouseButton = 1
         If e.Button = Windows.Forms.MouseButtons.Right = True Then iMouseButton = 2
 
-        ' Mono hands a click on a disabled child (a setup icon while digitizing, the search box)
-        ' on to the picture with the child's own coordinates; it is taken where it was made.
-        Dim ptPointer As Point = Control.MousePosition
-        Dim ctlUnder As Control = PictureBoxXYMain.GetChildAtPoint(PictureBoxXYMain.PointToClient(ptPointer), GetChildAtPointSkip.Invisible)
-        If ctlUnder IsNot Nothing AndAlso Not ctlUnder.Enabled AndAlso ctlUnder.PointToClient(ptPointer) = e.Location Then _
-            e = New MouseEventArgs(e.Button, e.Clicks, e.X + ctlUnder.Left, e.Y + ctlUnder.Top, e.Delta)
+        ' A click on a disabled child (a setup icon while digitizing, the search box) is taken
+        ' where it was made.
+        e = MouseEventWhereMade(PictureBoxXYMain, e)
 
         If e.X > iPanelWidth Or e.X < 0 Then Exit Sub
         If e.Y > iPanelHeight Or e.Y < 0 Then Exit Sub

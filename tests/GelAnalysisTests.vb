@@ -117,6 +117,39 @@ Public Class GelAnalysisTests
         Ui.Invoke(X11Driver, "XSetInputFocus", Ui.GetValue(X11Driver, "DisplayHandle"), f.Handle, oRevertToParent, IntPtr.Zero)
     End Sub
 
+    <Runtime.InteropServices.DllImport("libXtst.so.6")>
+    Private Shared Function XTestFakeMotionEvent(ByVal display As IntPtr, ByVal screen As Integer, ByVal x As Integer, ByVal y As Integer, ByVal delay As IntPtr) As Integer
+    End Function
+
+    <Runtime.InteropServices.DllImport("libXtst.so.6")>
+    Private Shared Function XTestFakeButtonEvent(ByVal display As IntPtr, ByVal button As Integer, ByVal isPress As Boolean, ByVal delay As IntPtr) As Integer
+    End Function
+
+    ''' <summary>
+    ''' A left-button drag on a control as the X server delivers the user's: the pointer moves in
+    ''' onto ptFrom, the button is pressed there, the pointer moves to ptTo in five steps and the
+    ''' button is released (the control's client coordinates).
+    ''' </summary>
+    Private Shared Sub XDrag(ByVal ctl As Control, ByVal ptFrom As Point, ByVal ptTo As Point)
+        Dim display As IntPtr = CType(Ui.GetValue(X11Driver, "DisplayHandle"), IntPtr)
+        Dim lSteps As New List(Of Action)
+        For i As Integer = 5 To 0 Step -1
+            Dim ptScreen As Point = ctl.PointToScreen(New Point(ptFrom.X - i, ptFrom.Y))
+            lSteps.Add(Sub() XTestFakeMotionEvent(display, 0, ptScreen.X, ptScreen.Y, IntPtr.Zero))
+        Next
+        lSteps.Add(Sub() XTestFakeButtonEvent(display, 1, True, IntPtr.Zero))
+        For i As Integer = 1 To 5
+            Dim ptScreen As Point = ctl.PointToScreen(New Point(ptFrom.X + (ptTo.X - ptFrom.X) * i \ 5, ptFrom.Y + (ptTo.Y - ptFrom.Y) * i \ 5))
+            lSteps.Add(Sub() XTestFakeMotionEvent(display, 0, ptScreen.X, ptScreen.Y, IntPtr.Zero))
+        Next
+        lSteps.Add(Sub() XTestFakeButtonEvent(display, 1, False, IntPtr.Zero))
+        For Each actStep As Action In lSteps
+            actStep()
+            Ui.Invoke(X11Driver, "XFlush", display)
+            Ui.Pump(50)
+        Next
+    End Sub
+
     ''' <summary>No formGel error dialog was answered during the run.</summary>
     Private Shared Sub AssertNoErrors()
         Assert.DoesNotContain(Ui.Answered, Function(c As String) c.Contains("general error") OrElse c.Contains("occurred in module"))
@@ -490,23 +523,27 @@ Public Class GelAnalysisTests
                        Dim iX As Integer = PixelAt(f, 150)
                        Dim iTop As Integer = CInt(Ui.GetValue(f, "iDensityGraphMarginY"))
                        Dim iHeight As Integer = CInt(Ui.GetValue(f, "iDensityGraphHeight"))
-                       ' Drag the first Gaussian peak over the second band and press Enter.
+                       ' Drag the first Gaussian peak by its middle over the second band, the mouse
+                       ' moved through the X server (the peak boxes are disabled children of the
+                       ' profile), and press Enter. The box moves as far as the mouse did.
+                       Dim ptMoved, ptMouseMoved As Point
                        Dim t As New Timer With {.Interval = 100}
                        AddHandler t.Tick, Sub()
                                               If Not CBool(Ui.GetValue(f, "bDensityResolveFlag")) Then Exit Sub
                                               t.Stop()
                                               Dim box As PictureBox = CType(Ui.GetValue(f, "PictureBoxDensityResolve"), PictureBox())(1)
+                                              Dim ptBox As Point = box.Location
                                               Dim ptIn As New Point(box.Left + box.Width \ 2, box.Top + box.Height \ 2)
-                                              Ui.Invoke(pb, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, ptIn.X, ptIn.Y, 0))
-                                              Ui.Invoke(pb, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, ptIn.X, ptIn.Y, 0))
                                               Dim ptTo As New Point(iX, iTop + iHeight - box.Height \ 2 - 1)
-                                              Ui.Invoke(pb, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, ptTo.X, ptTo.Y, 0))
-                                              Ui.Invoke(pb, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, ptTo.X, ptTo.Y, 0))
+                                              XDrag(pb, ptIn, ptTo)
+                                              ptMoved = box.Location - New Size(ptBox)
+                                              ptMouseMoved = ptTo - New Size(ptIn)
                                               Ui.Invoke(f, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                                           End Sub
                        t.Start()
                        Ui.Click(f.ButtonDensityResolve)
                        t.Stop()
+                       Assert.Equal(ptMouseMoved, ptMoved)
                        Assert.False(CBool(Ui.GetValue(f, "bDensityResolveFlag")))
                        ' The resolved peak replaces the band's own and sits around row 150.
                        Assert.Equal(2, Peaks(f))
