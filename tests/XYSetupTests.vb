@@ -254,6 +254,7 @@ Public Class XYSetupTests
                       Ui.Click(f.ButtonXYSetupOptionsOK)
                       Ui.Pump(100)
                       Assert.Equal("25", tb.Text)
+                      Assert.Equal(25, G.iXYDashedVertWindow)
                       Assert.True(f.Visible)
                   Next
                   Assert.Equal(2, Ui.Answered.Where(Function(c) c.StartsWith("Vertical Search Window|")).Count())
