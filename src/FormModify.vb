@@ -48,6 +48,7 @@ Public Class formModify
         ' pass.
         If iLocalExit = 0 Then
             CloseFormModify()        'Normal Form X Exit
+            If iLocalExit = 0 Then e.Cancel = True
         End If
 
     End Sub
@@ -168,7 +169,7 @@ Public Class formModify
 
         ' Checks run in order: nothing usable, then smaller than 10 pixels, then larger than 32000
         ' pixels with a prompt.
-        If ImagemanModifyMain.Images.Count = 0 Or ImagemanModifyMain.Images.CurrentImage.Width = 0 Or ImagemanModifyMain.Images.CurrentImage.Height = 0 Or cImageNameModify = "" Then
+        If ImagemanModifyMain.Images.Count = 0 OrElse ImagemanModifyMain.Images.CurrentImage.Width = 0 OrElse ImagemanModifyMain.Images.CurrentImage.Height = 0 OrElse cImageNameModify = "" Then
             cMessage = "Caution! No image loaded..." & vbCrLf & vbCrLf & "Make sure the file selected is a standard format image file (e.g. TIF, JPG, BMP, GIF, etc)."
             MessageBox.Show(cMessage, "Load Image", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             iCancelFlag = 1
@@ -224,12 +225,12 @@ ErrorHandler:
             SaveFileDialogModify.Filter = "All Image Files|*.bmp;*.dib;*.rle;*.tif;*.tiff;*.JP2;*.JPC;*.J2K;*.jpg;*.jpeg;*.pcx;*.dcx;*.png;*.wmf;*.emf;" & "|Windows Bitmap|*.bmp;*.dib;*.rle|TIFF Images|*.tif;*.tiff|JPEG 2000|*.JP2;*.JPC;*.J2K|JPG Images|*.jpg;*.jpeg|Zsoft PCX|*.pcx|Zsoft DCX|*.dcx|PNG Images|*.png|Windows Metafile|*.wmf;*.emf"
 
             If System.Windows.Forms.DialogResult.OK = SaveFileDialogModify.ShowDialog() Then
-                ' Takes the last three characters in lower case, so "scan.TIF" gives "tif" and
-                ' "photo.jpeg" gives "peg".
-                cExt = SaveFileDialogModify.FileName.Substring(SaveFileDialogModify.FileName.Length - 3, 3).ToLower
+                ' Takes the extension after the last period in lower case, so "scan.TIF" gives "tif" and
+                ' "photo.jpeg" gives "jpeg".
+                cExt = System.IO.Path.GetExtension(SaveFileDialogModify.FileName).TrimStart("."c).ToLower
                 img = ImagemanModifyMain.Images.CurrentImage
                 enc = RegisteredEncoders.GetEncoder(cExt)
-                ' When no encoder is registered for those three letters, the save ends without a
+                ' When no encoder is registered for that extension, the save ends without a
                 ' message and bImageModifiedFlag stays set.
                 If enc Is Nothing Then Exit Sub
                 ' Opened only after an encoder is found; FileMode.Create overwrites any existing
@@ -260,6 +261,7 @@ ErrorHandler:
 
 ErrorHandler:
         cLocation = "formModify: mnuModifySave_Click"
+        If Not stream Is Nothing Then stream.Close()
         GeneralErrorHandler()
 
     End Sub
@@ -273,11 +275,12 @@ ErrorHandler:
 
         ' Reset right after the call, so the next Open shows the dialog again.
         bBypassLoadPrompt = True
+        iCancelFlag = 0
         mnuModifyOpen_Click(Nothing, System.EventArgs.Empty)               'Force load image automatically
         bBypassLoadPrompt = False
 
-        ' The reloaded image matches the file on disk, so there is nothing to save.
-        bImageModifiedFlag = False
+        ' After a successful reload the image matches the file on disk, so there is nothing to save.
+        If iCancelFlag = 0 Then bImageModifiedFlag = False
 
     End Sub
 
@@ -525,10 +528,11 @@ ErrorHandler:
                 Exit Sub
             End If
 
-            ' 6 is Yes; No continues the close and discards the changes. A cancelled save dialog
-            ' does not stop the close.
+            ' 6 is Yes; No continues the close and discards the changes. A cancelled or failed
+            ' save keeps this window open.
             If iMessageButton = 6 Then
                 mnuModifySave_Click(Nothing, System.EventArgs.Empty)
+                If bImageModifiedFlag = True Then Exit Sub
             End If
 
         End If

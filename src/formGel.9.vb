@@ -120,7 +120,7 @@ Partial Public Class formGel
             End If
         End If
 
-        If ImagemanGelMain.Images.Count = 0 Or ImagemanGelMain.Images.CurrentImage.Width = 0 Or ImagemanGelMain.Images.CurrentImage.Height = 0 Or cImageNameGel = "" Then
+        If ImagemanGelMain.Images.Count = 0 OrElse ImagemanGelMain.Images.CurrentImage.Width = 0 OrElse ImagemanGelMain.Images.CurrentImage.Height = 0 OrElse cImageNameGel = "" Then
             cMessage = "Caution! No image loaded..." & vbCrLf & vbCrLf & _
                 "Make sure the file selected is a standard format image file (e.g. TIF, JPG, BMP, GIF, etc)."
             Dim result As Integer = System.Windows.Forms.MessageBox.Show(cMessage, "Load Image", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Exclamation)

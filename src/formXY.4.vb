@@ -115,9 +115,9 @@ Partial Public Class formXY
                 Exit Sub
             End If
         End If
-        If ImagemanXYMain.Images.Count = 0 Or _
-        ImagemanXYMain.Images.CurrentImage.Width = 0 Or _
-        ImagemanXYMain.Images.CurrentImage.Height = 0 Or _
+        If ImagemanXYMain.Images.Count = 0 OrElse _
+        ImagemanXYMain.Images.CurrentImage.Width = 0 OrElse _
+        ImagemanXYMain.Images.CurrentImage.Height = 0 OrElse _
         cImageNameXY = "" Then
             cMessage = "Caution! No image loaded..." & vbCrLf & vbCrLf & _
                 "Make sure the file selected is a standard format image file (e.g. TIF, JPG, BMP, GIF, etc)."

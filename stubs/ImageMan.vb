@@ -208,8 +208,8 @@ Namespace DTI.ImageMan.Codecs
         Public Shared Function GetEncoder(ByVal cExt As String) As ImEncoder
             Select Case LCase(cExt)
                 Case "bmp", "dib", "rle" : Return New SystemEncoder(ImageFormat.Bmp)
-                Case "tif", "iff" : Return New TifEncoder
-                Case "jpg", "peg" : Return New SystemEncoder(ImageFormat.Jpeg)
+                Case "tif", "tiff" : Return New TifEncoder
+                Case "jpg", "jpeg" : Return New SystemEncoder(ImageFormat.Jpeg)
                 Case "png" : Return New PngEncoder
                 Case "gif" : Return New GifEncoder
             End Select
