@@ -903,15 +903,15 @@ ErrorHandler:
         Else
             iTutorialBeginX = CInt(Int(iTutorialBeginX / iImageWidth * iPanelWidth))
         End If
-        If iPanelHeight = iImageHeight Then
+        If iPanelWidth = iImageWidth Then
             iTutorialEndX = iTutorialEndX
         Else
-            iTutorialEndX = CInt(Int(iTutorialEndX / iImageHeight * iPanelHeight))
+            iTutorialEndX = CInt(Int(iTutorialEndX / iImageWidth * iPanelWidth))
         End If
-        If iPanelWidth = iImageWidth Then
+        If iPanelHeight = iImageHeight Then
             iTutorialBeginY = iTutorialBeginY
         Else
-            iTutorialBeginY = CInt(Int(iTutorialBeginY / iImageWidth * iPanelWidth))
+            iTutorialBeginY = CInt(Int(iTutorialBeginY / iImageHeight * iPanelHeight))
         End If
         If iPanelHeight = iImageHeight Then
             iTutorialEndY = iTutorialEndY
