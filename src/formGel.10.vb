@@ -386,6 +386,7 @@ ErrorHandler:
         Exit Sub
 
 ErrorHandler:
+        Call GelMenuOn()
         cLocation = "formGel: IMModifyBitDepth"
         GeneralErrorHandler()
 
@@ -408,7 +409,9 @@ ErrorHandler:
 
         ' GetPixel reads from this bitmap copy, so it is fetched again after every call, even when
         ' no processor ran.
+        Dim bmpOld As IDisposable = bmpGetPixel
         bmpGetPixel = ImagemanGelMain.Images.CurrentImage.GetBitmapImage()
+        If bmpOld IsNot Nothing AndAlso bmpOld IsNot bmpGetPixel Then bmpOld.Dispose()
 
         Exit Sub
 
