@@ -334,10 +334,10 @@ GeneralErrorHandler:
             bButtonGelAnalyzeEnabled = Me.ButtonGelAnalyze.Enabled
             Me.ButtonGelAnalyze.Enabled = False
             CheckWindowSize()
-            If Me.WindowState = FormWindowState.Minimized Then Exit Sub
-            If Me.PictureBoxGelMain.ClientSize.Width = 0 Then Exit Sub
-            If Me.PictureBoxGelMain.ClientSize.Height = 0 Then Exit Sub
-            If iLocalExit = 1 Then Exit Sub 'Added to solve issue in PBDrawMain during Shutdown() processing with iAnalyzeMode = 0
+            If Me.WindowState = FormWindowState.Minimized Then Me.ButtonGelAnalyze.Enabled = bButtonGelAnalyzeEnabled : Exit Sub
+            If Me.PictureBoxGelMain.ClientSize.Width = 0 Then Me.ButtonGelAnalyze.Enabled = bButtonGelAnalyzeEnabled : Exit Sub
+            If Me.PictureBoxGelMain.ClientSize.Height = 0 Then Me.ButtonGelAnalyze.Enabled = bButtonGelAnalyzeEnabled : Exit Sub
+            If iLocalExit = 1 Then Me.ButtonGelAnalyze.Enabled = bButtonGelAnalyzeEnabled : Exit Sub 'Added to solve issue in PBDrawMain during Shutdown() processing with iAnalyzeMode = 0
 
             If bDistanceMeasureFlag = True Then mnuGelDistanceMeasuringTool_Click(Nothing, System.EventArgs.Empty)
 
