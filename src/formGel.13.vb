@@ -424,15 +424,15 @@ DiaErr1:
             End If
             cMessage = cMessage & vbCrLf & vbCrLf & "No Background Correction was selected for this image, so the non-zero Background values will be included in the results for each " & cGelModeText3 & " (which may reduce the accuracy of the results). You may want to Exit the analysis and select a Background Subtraction Method for this image." & vbCrLf & vbCrLf & "Do you want to continue the analysis without any Background subtraction?" & vbCrLf & vbCrLf & "Yes - Continue Analysis" & vbCrLf & "No - Backup to " & cGelModeText3 & " Drawing" & vbCrLf & "Cancel - Continue Analysis and Disable this Message Permanently"
             iMessageButton = MessageBox.Show(cMessage, cGelModeText3 & " Background Caution", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
-        End If
-        ' 7 is DialogResult.No, which sends the user back to box drawing through
-        ' iTestBackgroundFlag = 99. 2 is Cancel, which permanently disables this warning.
-        If iMessageButton = 7 Then
-            'No. Go back to Gel Boxes...
-            iTestBackgroundFlag = 99
-        End If
-        If iMessageButton = 2 Then
-            iWarningPerm3 = 1
+            ' 7 is DialogResult.No, which sends the user back to box drawing through
+            ' iTestBackgroundFlag = 99. 2 is Cancel, which permanently disables this warning.
+            If iMessageButton = 7 Then
+                'No. Go back to Gel Boxes...
+                iTestBackgroundFlag = 99
+            End If
+            If iMessageButton = 2 Then
+                iWarningPerm3 = 1
+            End If
         End If
 
         Exit Sub
