@@ -325,9 +325,9 @@ DSDensityLineAdjustError:
             ' Size is lane width times sample span. Width 20 and span 30 give 600, so a background
             ' of 1200 averages 2 per pixel.
             sSegSize(iPeakIndex) = (iGelBoxRight(iSegBoxIndex) - iGelBoxLeft(iSegBoxIndex)) * (iDensityRCP - iDensityLCP)
-            sDensitySegAvgBkg(iPeakIndex) = background2 / sSegSize(iPeakIndex)
+            If sSegSize(iPeakIndex) <> 0 Then sDensitySegAvgBkg(iPeakIndex) = background2 / sSegSize(iPeakIndex) Else sDensitySegAvgBkg(iPeakIndex) = 0
             sSegMaximumPixel(iPeakIndex) = sSegMaximumPixel(iPeakIndex) - sDensitySegAvgBkg(iPeakIndex)
-            sSegAveragePixel(iPeakIndex) = (sSegPixelTotalRaw(iPeakIndex) - sSegBackground(iPeakIndex)) / sSegSize(iPeakIndex)
+            If sSegSize(iPeakIndex) <> 0 Then sSegAveragePixel(iPeakIndex) = (sSegPixelTotalRaw(iPeakIndex) - sSegBackground(iPeakIndex)) / sSegSize(iPeakIndex) Else sSegAveragePixel(iPeakIndex) = 0
             ' Width mode 2 multiplies the per-pixel maximum and average back up by the lane width.
             If iGelLaneWidthMode = 2 Then sSegMaximumPixel(iPeakIndex) = sSegMaximumPixel(iPeakIndex) * (iGelBoxRight(iSegBoxIndex) - iGelBoxLeft(iSegBoxIndex))
             If iGelLaneWidthMode = 2 Then sSegAveragePixel(iPeakIndex) = sSegAveragePixel(iPeakIndex) * (iGelBoxRight(iSegBoxIndex) - iGelBoxLeft(iSegBoxIndex))
@@ -372,6 +372,7 @@ DSDensityFindAreaFinish:
         ButtonDensityBaseline.Visible = False
         ButtonDensityResolve.Visible = False
         ButtonDensitySaveXY.Visible = False
+        gelPenBack.Dispose()
         Exit Sub
 
 DSDensityFindAreaContinue:
@@ -411,9 +412,11 @@ DSDensityFindAreaContinue:
             Next idcounter
         End If
 
+        gelPenBack.Dispose()
         Exit Sub
 
 DSDensityFindAreaError:
+        If gelPenBack IsNot Nothing Then gelPenBack.Dispose()
         cLocation = "formGel: DSDensityFindArea"
         GeneralErrorHandler()
         Exit Sub
