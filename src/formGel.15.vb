@@ -253,8 +253,8 @@ DSDensityLineAdjustError:
                 tempYAvg = (sDensityLaneY(iSegBoxIndex, iGreater) + sDensityLaneY(iSegBoxIndex, iGreater + 1)) / 2
                 background1 = ((iHalfDist - sDensityLaneX(iSegBoxIndex, iDensityLCP)) / tempSide) * tempX + ((1 - (iCurrY / iDensityGraphHeight)) * sGelYdif + sGelYmin)
                 tempXl = (sDensityLaneX(iSegBoxIndex, iGreater + 1) - sDensityLaneX(iSegBoxIndex, iGreater))
-                ' A baseline below 1 counts as zero background.
-                If background1 < 1 Then background1 = 0
+                ' A negative baseline counts as zero background.
+                If background1 < 0 Then background1 = 0
                 sDensityAreaI = (tempYAvg - background1) * tempXl
                 background2 += background1 * tempXl
                 sDensityArea = sDensityArea + sDensityAreaI

@@ -83,8 +83,8 @@ Partial Public Class formGel
             ' left-end height of 0.5, the result is 0.5 + 0.25 * 1.0 = 0.75.
             sResolveBaseLineX = ((sBLX - sDensityLaneX(iSegBoxIndex, iDensityLCP)) / sPCT) * sResolveSlope + ((1 - (myBaselineY1 / (iDensityGraphHeight))) * (sGelYdif) + sGelYmin)
             sResolveWidth = sDensityLaneX(iSegBoxIndex, iX + 1) - sDensityLaneX(iSegBoxIndex, iX)
-            ' Baseline heights under 1 data unit, including negative ones, are taken as 0.
-            If sResolveBaseLineX < 1 Then
+            ' Negative baseline heights are taken as 0.
+            If sResolveBaseLineX < 0 Then
                 sResolveBaseLineX = 0
             End If
             ' This is the trapezoid-style strip area: mean curve height minus baseline height,
