@@ -105,7 +105,7 @@ Partial Public Class formGel
             ' ratio of target areas. E.g. boxes 100-160 and 140-200 overlap by 20, so the first
             ' ends at 150 and the second starts at 151. At index 3 this reads slot 4, which exists
             ' because the arrays are dimensioned (4), and it stays 0.
-            If iCalculatedInt7(iIndex5) = 2 And iCalculatedInt7(iIndex5 + 1) = 2 Then
+            If iCalculatedInt7(iIndex5) = 2 And iCalculatedInt7(iIndex5 + 1) = 2 And BoxRight(iIndex5) >= BoxLeft(iIndex5 + 1) Then
                 bInnerMovedLeftFlag = False
                 BoxRight(iIndex5) = BoxRight(iIndex5) - CInt((BoxRight(iIndex5) - BoxLeft(iIndex5 + 1)) / 2)
                 BoxLeft(iIndex5 + 1) = BoxRight(iIndex5) + 1
@@ -132,17 +132,20 @@ Partial Public Class formGel
                 Loop
             End If
 
-            ' All three boxes overlap: both shared spans are split at their midpoints, then box
+            ' Box 1 or box 2 overlaps both others: each shared span is split at its midpoint (box
+            ' 1 is cut no further right than box 2's right edge), then box
             ' 1's right edge and box 3's left edge are pulled inward until each reaches its target
             ' area. Box 2 takes what lies between them. Nothing changes unless both outer boxes
             ' stay wider than 3 pixels.
-            If iCalculatedInt7(iIndex5) = 3 And iIndex5 = 2 Then
+            If iIndex5 = 2 And (iCalculatedInt7(1) = 3 Or iCalculatedInt7(2) = 3) Then
                 bInnerMovedLeftFlag = False
                 bInnerMovedRightFlag = False
-                BoxRight(iIndex5 - 1) = BoxRight(iIndex5 - 1) - CInt((BoxRight(iIndex5 - 1) - BoxLeft(iIndex5)) / 2)
+                BoxRight(iIndex5 - 1) = Math.Min(BoxRight(iIndex5 - 1), BoxRight(iIndex5)) - CInt((Math.Min(BoxRight(iIndex5 - 1), BoxRight(iIndex5)) - BoxLeft(iIndex5)) / 2)
                 BoxLeft(iIndex5) = BoxRight(iIndex5 - 1) + 1
-                BoxRight(iIndex5) = BoxRight(iIndex5) - CInt((BoxRight(iIndex5) - BoxLeft(iIndex5 + 1)) / 2)
-                BoxLeft(iIndex5 + 1) = BoxRight(iIndex5) + 1
+                If BoxRight(iIndex5) >= BoxLeft(iIndex5 + 1) Then
+                    BoxRight(iIndex5) = BoxRight(iIndex5) - CInt((BoxRight(iIndex5) - BoxLeft(iIndex5 + 1)) / 2)
+                    BoxLeft(iIndex5 + 1) = BoxRight(iIndex5) + 1
+                End If
                 iIndex8 = 0
                 iIndex9 = 0
                 Do While True
