@@ -458,7 +458,7 @@ ErrorHandler:
 		iGelNegative = 1
 		ImagemanGelMain.Refresh()
 		'We'll assume that the backgrounds quite bright and sample 2% of pixels transversing upper image
-		For j = 1 To iImageWidth Step CInt(iImageWidth / 25)
+		For j = 1 To iImageWidth Step System.Math.Max(1, CInt(iImageWidth / 25))
 			' The sample coordinates are made relative to the image centre and the current scroll
 			' offset.
 			iTXA = j - imScaleLeft - iIMWidthHalf
