@@ -181,7 +181,7 @@ ErrorHandler:
                                             "Do you still want to Exit the Gel Analysis?", "Sequence Info", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             End If
             ' Answering No clears both exit flags, so the analysis screen stays open as it was.
-            If iMessageButton = DialogResult.No Then
+            If bSequenceVerticalWarning = True And iMessageButton = DialogResult.No Then
                 iKKFlag = 0
                 iLocalExit = 0
                 Exit Sub
