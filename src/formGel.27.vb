@@ -399,7 +399,9 @@ ERROR_CUT_INTO_PIECES:
         myFont = New Font("MS Sans Serif", 10)
         If sSystemDpiRatio <> 1 Then
             ' The font size is divided by the system DPI ratio to offset display scaling.
-            myFont = New Font(myFont.Name, myFont.Size / sSystemDpiRatio, myFont.Style)
+            Dim myBaseFont As Font = myFont
+            myFont = New Font(myBaseFont.Name, myBaseFont.Size / sSystemDpiRatio, myBaseFont.Style)
+            myBaseFont.Dispose()
         End If
         myBrush = New SolidBrush(Drawing.Color.Black)
         ' Sized iGelNum + 1 because segments are numbered from 1 and slot 0 is left unused.
@@ -506,7 +508,7 @@ ERROR_CUT_INTO_PIECES:
         End If
 
         If iGelScanDirection = 2 Then        'Bottom to Top
-            For i = iGelNum To 1 Step -1
+            For i = 1 To iGelNum
                 If myOverlapping(i) = False Then
                     cSequenceString &= UCase(VB.Left(cSegName(myIndex(i)), 1))
                     LabelSegBox(myIndex(i)).Text = UCase(cSegName(myIndex(i)))
@@ -524,6 +526,8 @@ ERROR_CUT_INTO_PIECES:
         'Display the results of the gel reading
         DrawResultsGridAll()
 
+        myFont.Dispose()
+        myBrush.Dispose()
         Cursor = Cursors.Default
         Exit Sub
 
