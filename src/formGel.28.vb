@@ -212,7 +212,7 @@ ErrorHandler:
                     ' The left end must stay left of its own right end both in pixels and after
                     ' scaling to data units and rounding, so the span never shrinks to zero width
                     ' in data units.
-                    If e.X < LineShapeDensityBaseline(i).X2 And CInt(e.X / iDensityGraphWidth * sGelXdif + sGelXmin) < CInt(LineShapeDensityBaseline(i).X2 / iDensityGraphWidth * sGelXdif + sGelXmin) Then
+                    If e.X < LineShapeDensityBaseline(i).X2 And CInt((e.X - iDensityGraphMarginX) / iDensityGraphWidth * sGelXdif + sGelXmin) < CInt((LineShapeDensityBaseline(i).X2 - iDensityGraphMarginX) / iDensityGraphWidth * sGelXdif + sGelXmin) Then
                         LineShapeDensityBaseline(i).X1 = e.X
                         LineShapeDensityBaseline(i).Y1 = e.Y
                         DSDensityLineAdjust(i)
@@ -221,7 +221,7 @@ ErrorHandler:
                 If i <> 1 Then
                     ' Besides its own right end, a left end may not pass the previous peak's right
                     ' end, though it may touch it, so neighbouring baselines never overlap.
-                    If e.X >= LineShapeDensityBaseline(i - 1).X2 And CInt(e.X / iDensityGraphWidth * sGelXdif + sGelXmin) < CInt(LineShapeDensityBaseline(i).X2 / iDensityGraphWidth * sGelXdif + sGelXmin) And e.X < LineShapeDensityBaseline(i).X2 Then
+                    If e.X >= LineShapeDensityBaseline(i - 1).X2 And CInt((e.X - iDensityGraphMarginX) / iDensityGraphWidth * sGelXdif + sGelXmin) < CInt((LineShapeDensityBaseline(i).X2 - iDensityGraphMarginX) / iDensityGraphWidth * sGelXdif + sGelXmin) And e.X < LineShapeDensityBaseline(i).X2 Then
                         LineShapeDensityBaseline(i).X1 = e.X
                         LineShapeDensityBaseline(i).Y1 = e.Y
                         DSDensityLineAdjust(i)
@@ -231,7 +231,7 @@ ErrorHandler:
 
             If VB.Right(cDensityDragVar, 1) = "2" Then
                 If i = iPeakCount Then
-                    If e.X > LineShapeDensityBaseline(i).X1 And CInt(e.X / iDensityGraphWidth * sGelXdif + sGelXmin) > CInt(LineShapeDensityBaseline(i).X1 / iDensityGraphWidth * sGelXdif + sGelXmin) Then
+                    If e.X > LineShapeDensityBaseline(i).X1 And CInt((e.X - iDensityGraphMarginX) / iDensityGraphWidth * sGelXdif + sGelXmin) > CInt((LineShapeDensityBaseline(i).X1 - iDensityGraphMarginX) / iDensityGraphWidth * sGelXdif + sGelXmin) Then
                         LineShapeDensityBaseline(i).X2 = e.X
                         LineShapeDensityBaseline(i).Y2 = e.Y
                         DSDensityLineAdjust(i)
@@ -240,7 +240,7 @@ ErrorHandler:
                 If i <> iPeakCount Then
                     ' The right end mirrors the left end: it stays right of its own left end and
                     ' may not pass the next peak's left end.
-                    If e.X > LineShapeDensityBaseline(i).X1 And CInt(e.X / iDensityGraphWidth * sGelXdif + sGelXmin) > CInt(LineShapeDensityBaseline(i).X1 / iDensityGraphWidth * sGelXdif + sGelXmin) And e.X <= LineShapeDensityBaseline(i + 1).X1 Then
+                    If e.X > LineShapeDensityBaseline(i).X1 And CInt((e.X - iDensityGraphMarginX) / iDensityGraphWidth * sGelXdif + sGelXmin) > CInt((LineShapeDensityBaseline(i).X1 - iDensityGraphMarginX) / iDensityGraphWidth * sGelXdif + sGelXmin) And e.X <= LineShapeDensityBaseline(i + 1).X1 Then
                         LineShapeDensityBaseline(i).X2 = e.X
                         LineShapeDensityBaseline(i).Y2 = e.Y
                         DSDensityLineAdjust(i)
