@@ -472,10 +472,11 @@ GeneralErrorHandler:
                         Else
                             iXP2Box = CInt(Int(iGelBoxRight(iSegIndex) / iImageWidth * iPanelWidth)) + iShiftPixelX
                         End If
-                        ' The right end moves in by a quarter of the span after the left end has
-                        ' already moved. A box from 100 to 200 is drawn from 125 to 181.
-                        iXP1 = iXP1 + CInt(0.25 * (iXP2Box - iXP1))
-                        iXP2Box = iXP2Box - CInt(0.25 * (iXP2Box - iXP1))
+                        ' Both ends move in by a quarter of the full span. A box from 100 to 200 is
+                        ' drawn from 125 to 175.
+                        Dim iXPInset As Integer = CInt(0.25 * (iXP2Box - iXP1))
+                        iXP1 = iXP1 + iXPInset
+                        iXP2Box = iXP2Box - iXPInset
 
                         If iGelScanDirection = 1 Then
                             If iPanelHeight = iImageHeight Then

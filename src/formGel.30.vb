@@ -160,10 +160,10 @@ Partial Public Class formGel
                 iTempRight = CInt(Int(iGelBoxRight(iSeg) / iImageWidth * iPanelWidth)) + iShiftPixelX
             End If
 
-            ' The right inset is computed from the span already narrowed by the left inset, so 100
-            ' - 200 becomes 125 - 181, not 125 - 175.
-            iTempLeft = iTempLeft + CInt(0.25 * (iTempRight - iTempLeft))
-            iTempRight = iTempRight - CInt(0.25 * (iTempRight - iTempLeft))
+            ' Both insets are a quarter of the full span, so 100 - 200 becomes 125 - 175.
+            Dim iTempInset As Integer = CInt(0.25 * (iTempRight - iTempLeft))
+            iTempLeft = iTempLeft + iTempInset
+            iTempRight = iTempRight - iTempInset
 
 
             ' Y is mapped like X; for any scan direction other than 1 or 2, iTempY keeps its
