@@ -548,6 +548,7 @@ ErrorHandler:
             picTest.Image = Nothing
         End If
         Me.Controls.Remove(picTest)
+        picTest.Dispose()
         ' This records the client size, not the 2.5x probe size, as the limit that later calls may
         ' skip testing under.
         iTestMemoryWidth = PictureBoxGelMain.ClientSize.Width
@@ -577,6 +578,7 @@ ErrorHandler:
         Dim result As Integer = System.Windows.Forms.MessageBox.Show(cMessage, "Memory Status Alert", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
         Err().Clear()
         Me.Controls.Remove(picTest)
+        If Not (picTest Is Nothing) Then picTest.Dispose()
         Call mnuGelView1_Click(Nothing, System.EventArgs.Empty)
     End Sub
 
