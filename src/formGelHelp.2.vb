@@ -187,7 +187,7 @@ Partial Public Class formGelHelp
                         "The Positive mode should be used for images where the gel bands are dark and the background is light."
 
             Case "HelpModeB6"
-                PictureBoxHelpMode.Image = My.Resources.gelSetupModeButton3p
+                PictureBoxHelpMode.Image = My.Resources.gelSetupModeButton3n
                 LabelHelpMode1.Text = "Dot Blot Analysis (Negative)"
                 LabelHelpMode2.Text = "Select this mode to sum all of the pixel intensities within a circular/elliptical blot region and perform an analysis " &
                         "on one or more blots in a dot blot array. " &
