@@ -158,7 +158,7 @@ Partial Public Class formGelHelp
                     PictureBoxHelpGeneral.Image = My.Resources.gelHelpSaveSegments
                 End If
                 If iGelScanMode = 3 Then
-                    PictureBoxHelpGeneral.Image = My.Resources.gelHelpShapesDotBlots
+                    PictureBoxHelpGeneral.Image = My.Resources.gelHelpSaveSegments
                 End If
                 LabelHelpGeneral1.Text = "Saving " & cGelModeText3 & " Box Positions"
                 LabelHelpGeneral2.Text = "After the " & cGelModeText3 & " Boxes have been defined, their positions can be saved by selecting Save Positions from the Options Menu or Toolbar." & vbCrLf & vbCrLf & _
@@ -507,7 +507,7 @@ Partial Public Class formGelHelp
                     PictureBoxHelpGeneral.Image = My.Resources.gelHelpSaveSegments
                 End If
                 If iGelScanMode = 3 Then
-                    PictureBoxHelpGeneral.Image = My.Resources.gelHelpShapesDotBlots
+                    PictureBoxHelpGeneral.Image = My.Resources.gelHelpSaveSegments
                 End If
                 LabelHelpGeneral1.Text = "Saving " & cGelModeText3 & " Box Positions"
                 LabelHelpGeneral2.Text = "After the " & cGelModeText3 & " Boxes have been defined, their positions can be saved by selecting Save Positions from the Options Menu or Toolbar." & vbCrLf & vbCrLf & _
