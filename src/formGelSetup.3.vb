@@ -126,11 +126,11 @@ PROC_ERR:
       ' write these same boxes again under its own tests.
       TextBoxLaneDrawing2.Text = iGelCloneLaneHoriz
     End If
-    If iGelScanMode = 2 And iGelDemoImage = 2 And iGelCloneLaneHoriz > 0 Then
+    If iGelScanMode = 2 And iGelDemoImage = 2 And iGelCloneSegHoriz > 0 And iGelCloneSegVert > 0 Then
       TextBoxSegmentDrawing2.Text = iGelCloneSegHoriz
       TextBoxSegmentDrawing4.Text = iGelCloneSegVert
     End If
-    If iGelScanMode = 3 And iGelDemoImage = 3 And iGelCloneLaneHoriz > 0 Then
+    If iGelScanMode = 3 And iGelDemoImage = 3 And iGelCloneDotHoriz > 0 And iGelCloneDotVert > 0 Then
       TextBoxSegmentDrawing2.Text = iGelCloneDotHoriz
       TextBoxSegmentDrawing4.Text = iGelCloneDotVert
     End If
