@@ -487,7 +487,7 @@ ErrorHandler: 'come here when error occurs
                     'grayscale image
                     iMessageButton = MessageBox.Show("The current image is a Grayscale image." & vbCrLf & vbCrLf & "This image cannot be analyzed in HSB Color Mode.", "Color Mode Alert", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     iGelImageColorModeTemp = 0
-                    iGelColorMode = 1
+                    iGelColorMode = 2
                     RadioButtonColorMode1.Checked = True
                     RadioButtonColorMode1.Focus()
                     Exit Sub
