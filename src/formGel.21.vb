@@ -406,10 +406,10 @@ mnuGelCurrentSettings_Click_Error:
         On Error GoTo mnuGelCopyScreenImage_Click_Error
 
         Application.DoEvents()
-        ' Alt+PrintScreen makes Windows copy the active window. The DoEvents before it lets
-        ' pending repaints finish first.
-        SendKeys.Send("%{PRTSC}")
-        ' Lets the queued keystroke be handled while this form is still active, before the message
+        ' The area of the screen covered by this window is copied to the clipboard as an image.
+        ' The DoEvents before it lets pending repaints finish first.
+        CopyWindowImageToClipboard(Me)
+        ' Lets pending messages be handled while this form is still active, before the message
         ' box opens and becomes the active window.
         Application.DoEvents()
         MessageBox.Show("The current screen image has been Copied to the Clipboard, and can now be Pasted into another program (presentation program, word processor, graphics, etc.).", "Screen Image", MessageBoxButtons.OK, MessageBoxIcon.Information)

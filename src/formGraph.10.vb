@@ -14,11 +14,11 @@ Partial Public Class formGraph
         ' failed copy is abandoned rather than retried.
         On Error GoTo ErrorHandler
         Application.DoEvents()
-        ' Alt+PrintScreen makes Windows copy only the active window to the clipboard. The
-        ' DoEvents before it lets the closed menu finish repainting so it is not captured. The
-        ' DoEvents after it lets the key be handled before the message box becomes the active
-        ' window.
-        SendKeys.Send("%{PRTSC}")
+        ' The area of the screen covered by this window is copied to the clipboard as an
+        ' image. The DoEvents before it lets the closed menu finish repainting so it is not
+        ' captured. The DoEvents after it lets pending messages be handled before the message
+        ' box becomes the active window.
+        CopyWindowImageToClipboard(Me)
         Application.DoEvents()
         MessageBox.Show("The current screen image has been Copied to the Clipboard, and can now be Pasted into another program (presentation program, word processor, graphics, etc.).", "Screen Image", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Exit Sub

@@ -187,12 +187,10 @@ ErrorHandler: 'Call general error handler
 
         On Error GoTo ErrorHandler
 
-        ' The first DoEvents lets the menu dropdown close before the capture. Alt+PrintScreen
-        ' copies only the active window to the Clipboard.
+        ' The first DoEvents lets the menu dropdown close before the capture.
         Application.DoEvents() 'Removes menu dropdown from print image
-        SendKeys.Send("%{PRTSC}") 'Alt-PRTSC sequence copies form window only to the Clipboard
-        ' The second DoEvents lets the keystroke be processed before the message box opens, so the
-        ' box itself is not captured.
+        CopyWindowImageToClipboard(Me) 'copies the screen area of the form window only to the Clipboard
+        ' The second DoEvents lets pending messages be processed before the message box opens.
         Application.DoEvents()
         MessageBox.Show("The current screen image has been Copied to the Clipboard, and can now be Pasted into another program (presentation program, word processor, graphics, etc.).", "Screen Image", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
