@@ -316,7 +316,7 @@ L0:
             ' so lines that leave the plot still show their visible part.
             If (iGraphType = 2 Or iGraphType = 3) And iDataPt < iXYNum Then
                 If iXP >= iFrame1 And iXP <= PictureBoxGraphMain.ClientSize.Width - iFrame1 And iYP >= iFrame1 And iYP <= PictureBoxGraphMain.ClientSize.Height - iFrame1 _
-                Or iXP2 >= iFrame1 And iXP2 <= PictureBoxGraphMain.ClientSize.Width - iFrame2 And iYP2 >= iFrame1 And iYP2 <= PictureBoxGraphMain.ClientSize.Height - iFrame2 Then PBDrawGraphLine()
+                Or iXP2 >= iFrame1 And iXP2 <= PictureBoxGraphMain.ClientSize.Width - iFrame1 And iYP2 >= iFrame1 And iYP2 <= PictureBoxGraphMain.ClientSize.Height - iFrame1 Then PBDrawGraphLine()
             End If
 
             ' Types 1 and 3 draw points, but only inside the frame. Each point is drawn after the

@@ -120,7 +120,7 @@ Partial Public Class formGraph
 							
 							'check for sufficient clearance from the bounding rectangle
 							'can you see the pixel drawn on the screen ?
-							If (iXP >= iFrame1 And iXP <= PictureBoxGraphMain.ClientSize.Width - iFrame1 And iYP >= iFrame1 And iYP <= PictureBoxGraphMain.ClientSize.Height - iFrame1) Or (iXP2 >= iFrame1 And iXP2 <= PictureBoxGraphMain.ClientSize.Width - iFrame2 And iYP2 >= iFrame1 And iYP2 <= PictureBoxGraphMain.ClientSize.Height - iFrame2) Then
+							If (iXP >= iFrame1 And iXP <= PictureBoxGraphMain.ClientSize.Width - iFrame1 And iYP >= iFrame1 And iYP <= PictureBoxGraphMain.ClientSize.Height - iFrame1) Or (iXP2 >= iFrame1 And iXP2 <= PictureBoxGraphMain.ClientSize.Width - iFrame1 And iYP2 >= iFrame1 And iYP2 <= PictureBoxGraphMain.ClientSize.Height - iFrame1) Then
 								
 								' A segment is drawn when at least one of its ends falls inside
 								' the framed area. Draw calls take no arguments and run right
@@ -220,7 +220,7 @@ Partial Public Class formGraph
 						
 						'check for sufficient clearance from the bounding rectangle
 						'can you see the pixel drawn on the screen ?
-						If (iXP >= iFrame1 And iXP <= PictureBoxGraphMain.ClientSize.Width - iFrame1 And iYP >= iFrame1 And iYP <= PictureBoxGraphMain.ClientSize.Height - iFrame1) Or (iXP2 >= iFrame1 And iXP2 <= PictureBoxGraphMain.ClientSize.Width - iFrame2 And iYP2 >= iFrame1 And iYP2 <= PictureBoxGraphMain.ClientSize.Height - iFrame2) Then
+						If (iXP >= iFrame1 And iXP <= PictureBoxGraphMain.ClientSize.Width - iFrame1 And iYP >= iFrame1 And iYP <= PictureBoxGraphMain.ClientSize.Height - iFrame1) Or (iXP2 >= iFrame1 And iXP2 <= PictureBoxGraphMain.ClientSize.Width - iFrame1 And iYP2 >= iFrame1 And iYP2 <= PictureBoxGraphMain.ClientSize.Height - iFrame1) Then
 							
 							PBDrawGraphLine()
 							
@@ -398,7 +398,7 @@ ErrorHandler:
 							
 							'check for sufficient clearance from the bounding rectangle
 							'can you see the pixel drawn on the screen ?
-							If (iXP >= iFrame1 And iXP <= PictureBoxGraphMain.ClientSize.Width - iFrame1 And iYP >= iFrame1 And iYP <= PictureBoxGraphMain.ClientSize.Height - iFrame1) Or (iXP2 >= iFrame1 And iXP2 <= PictureBoxGraphMain.ClientSize.Width - iFrame2 And iYP2 >= iFrame1 And iYP2 <= PictureBoxGraphMain.ClientSize.Height - iFrame2) Then
+							If (iXP >= iFrame1 And iXP <= PictureBoxGraphMain.ClientSize.Width - iFrame1 And iYP >= iFrame1 And iYP <= PictureBoxGraphMain.ClientSize.Height - iFrame1) Or (iXP2 >= iFrame1 And iXP2 <= PictureBoxGraphMain.ClientSize.Width - iFrame1 And iYP2 >= iFrame1 And iYP2 <= PictureBoxGraphMain.ClientSize.Height - iFrame1) Then
 								
 								PBDrawGraphLineHighlight()
 								
@@ -502,7 +502,7 @@ ErrorHandler:
 						
 						'check for sufficient clearance from the bounding rectangle
 						'can you see the pixel drawn on the screen ?
-						If (iXP >= iFrame1 And iXP <= PictureBoxGraphMain.ClientSize.Width - iFrame1 And iYP >= iFrame1 And iYP <= PictureBoxGraphMain.ClientSize.Height - iFrame1) Or (iXP2 >= iFrame1 And iXP2 <= PictureBoxGraphMain.ClientSize.Width - iFrame2 And iYP2 >= iFrame1 And iYP2 <= PictureBoxGraphMain.ClientSize.Height - iFrame2) Then
+						If (iXP >= iFrame1 And iXP <= PictureBoxGraphMain.ClientSize.Width - iFrame1 And iYP >= iFrame1 And iYP <= PictureBoxGraphMain.ClientSize.Height - iFrame1) Or (iXP2 >= iFrame1 And iXP2 <= PictureBoxGraphMain.ClientSize.Width - iFrame1 And iYP2 >= iFrame1 And iYP2 <= PictureBoxGraphMain.ClientSize.Height - iFrame1) Then
 							
 							PBDrawGraphLine()
 							
@@ -687,7 +687,7 @@ ErrorHandler:
 							
 							'check for sufficient clearance from the bounding rectangle
 							'can you see the pixel drawn on the screen ?
-							If (iXP >= iFrame1 And iXP <= PictureBoxGraphMain.ClientSize.Width - iFrame1 And iYP >= iFrame1 And iYP <= PictureBoxGraphMain.ClientSize.Height - iFrame1) Or (iXP2 >= iFrame1 And iXP2 <= PictureBoxGraphMain.ClientSize.Width - iFrame2 And iYP2 >= iFrame1 And iYP2 <= PictureBoxGraphMain.ClientSize.Height - iFrame2) Then
+							If (iXP >= iFrame1 And iXP <= PictureBoxGraphMain.ClientSize.Width - iFrame1 And iYP >= iFrame1 And iYP <= PictureBoxGraphMain.ClientSize.Height - iFrame1) Or (iXP2 >= iFrame1 And iXP2 <= PictureBoxGraphMain.ClientSize.Width - iFrame1 And iYP2 >= iFrame1 And iYP2 <= PictureBoxGraphMain.ClientSize.Height - iFrame1) Then
 								
 								PBDrawGraphLineHighlight()
 								
@@ -786,7 +786,7 @@ ErrorHandler:
 						
 						'check for sufficient clearance from the bounding rectangle
 						'can you see the pixel drawn on the screen ?
-						If (iXP >= iFrame1 And iXP <= PictureBoxGraphMain.ClientSize.Width - iFrame1 And iYP >= iFrame1 And iYP <= PictureBoxGraphMain.ClientSize.Height - iFrame1) Or (iXP2 >= iFrame1 And iXP2 <= PictureBoxGraphMain.ClientSize.Width - iFrame2 And iYP2 >= iFrame1 And iYP2 <= PictureBoxGraphMain.ClientSize.Height - iFrame2) Then
+						If (iXP >= iFrame1 And iXP <= PictureBoxGraphMain.ClientSize.Width - iFrame1 And iYP >= iFrame1 And iYP <= PictureBoxGraphMain.ClientSize.Height - iFrame1) Or (iXP2 >= iFrame1 And iXP2 <= PictureBoxGraphMain.ClientSize.Width - iFrame1 And iYP2 >= iFrame1 And iYP2 <= PictureBoxGraphMain.ClientSize.Height - iFrame1) Then
 							
 							PBDrawGraphLine()
 							
