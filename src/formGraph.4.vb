@@ -293,10 +293,12 @@ PROC_ERR:
         ' A zero-width range is widened by 10% of the value. For example, if every X is 5, the
         ' range becomes 5 to 5.5.
         If sGraphXmin = sGraphXmax Then
-            sGraphXmax = CSng(1.1 * sGraphXmin)
+            sGraphXmax = CSng(sGraphXmin + 0.1 * Math.Abs(sGraphXmin))
+            If sGraphXmax = sGraphXmin Then sGraphXmax = sGraphXmin + 1
         End If
         If sGraphYmin = sGraphYmax Then
-            sGraphYmax = CSng(1.1 * sGraphYmin)
+            sGraphYmax = CSng(sGraphYmin + 0.1 * Math.Abs(sGraphYmin))
+            If sGraphYmax = sGraphYmin Then sGraphYmax = sGraphYmin + 1
         End If
 
         'Swap X and Y limits if reversed Axis is desired
@@ -487,6 +489,8 @@ PROC_ERR:
             iRCPP = iRCP
             iCursorResetFlag = 0
         Else
+            iLCPP = 1
+            iRCPP = iXYNum
             For iXP = 1 To iXYNum
                 If Math.Abs(sXTT(iXP) - sGraphXmin) < myBigXDifferenceMin Then
                     myBigXDifferenceMin = Math.Abs(sXTT(iXP) - sGraphXmin)
