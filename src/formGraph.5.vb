@@ -87,10 +87,10 @@ Partial Public Class formGraph
 				End If
 				
 				'min and max equal codes
-				If sGraphXmin = sGraphXmax Then sGraphXmax = 1.1 * sGraphXmin
+				If sGraphXmin = sGraphXmax Then sGraphXmax = sGraphXmin + If(sGraphXmin = 0, 1.0!, 0.1! * System.Math.Abs(sGraphXmin))
 				' This keeps the axis span from being zero, which GSGetXP and the Y mapping divide
 				' by. For example, Ymin = Ymax = 2 becomes Ymax = 2.2.
-				If sGraphYmin = sGraphYmax Then sGraphYmax = 1.1 * sGraphYmin
+				If iInteger2 = iXYNum - 1 And sGraphYmin = sGraphYmax Then sGraphYmax = sGraphYmin + If(sGraphYmin = 0, 1.0!, 0.1! * System.Math.Abs(sGraphYmin))
 				
 				'save the derivative values by reassigning the sYTT and sXTT rather than drawing the graph points
 				If bLocalFlag Then
@@ -368,8 +368,8 @@ ErrorHandler:
 				End If
 				
 				'min and max equal codes
-				If sGraphXmin = sGraphXmax Then sGraphXmax = 1.1 * sGraphXmin
-				If sGraphYmin = sGraphYmax Then sGraphYmax = 1.1 * sGraphYmin
+				If sGraphXmin = sGraphXmax Then sGraphXmax = sGraphXmin + If(sGraphXmin = 0, 1.0!, 0.1! * System.Math.Abs(sGraphXmin))
+				If iInteger2 = iSmoothingFrame2 And sGraphYmin = sGraphYmax Then sGraphYmax = sGraphYmin + If(sGraphYmin = 0, 1.0!, 0.1! * System.Math.Abs(sGraphYmin))
 				
 				'save the smoothing data values by reassigning the sYTT and sXTT rather than drawing the graph points
 				If bLocalFlag Then
@@ -434,7 +434,9 @@ ErrorHandler:
 			If bLocalFlag Then
 				
 				'save derivative values
-				If cSmoothChoice = "Derivative" And iGraphDerivativeType = 1 Then
+				If iSmoothingSideNumber < 1 Then
+					'no values were computed, so the data points are kept
+				ElseIf cSmoothChoice = "Derivative" And iGraphDerivativeType = 1 Then
 					iXYNum = iXYNum - 1
 				Else
 					' The edge points without a full window on each side are dropped. In the
@@ -659,8 +661,8 @@ ErrorHandler:
 				End If
 				
 				'min and max equal codes
-				If sGraphXmin = sGraphXmax Then sGraphXmax = 1.1 * sGraphXmin
-				If sGraphYmin = sGraphYmax Then sGraphYmax = 1.1 * sGraphYmin
+				If sGraphXmin = sGraphXmax Then sGraphXmax = sGraphXmin + If(sGraphXmin = 0, 1.0!, 0.1! * System.Math.Abs(sGraphXmin))
+				If iInteger2 = iSmoothingFrame2 And sGraphYmin = sGraphYmax Then sGraphYmax = sGraphYmin + If(sGraphYmin = 0, 1.0!, 0.1! * System.Math.Abs(sGraphYmin))
 				
 				'save the smoothing data values by reassigning the sYTT and sXTT rather than drawing the graph points
 				If bLocalFlag Then
@@ -723,7 +725,9 @@ ErrorHandler:
 			If bLocalFlag Then
 				
 				'save derivative values
-				If cSmoothChoice = "Derivative" And iGraphDerivativeType = 1 Then
+				If iSmoothingSideNumber < 1 Then
+					'no values were computed, so the data points are kept
+				ElseIf cSmoothChoice = "Derivative" And iGraphDerivativeType = 1 Then
 					iXYNum = iXYNum - 1
 				Else
 					iXYNum = iXYNum - (2 * iSmoothingFrame1)
