@@ -552,6 +552,12 @@ modErrorHandler:
 		
 		If iAreaFlag = 0 Then
 			
+			If sXTT(iRCP) = sXTT(iLCP) Then
+				System.Windows.Forms.MessageBox.Show("The two cursor points must have different X values to calculate the Area.", "Area", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
+				GridGraphData.Focus()
+				Exit Sub
+			End If
+			
 			Call TestSortStatus()
 			
 			' Only scattered X order prompts; ascending, descending or all-equal data go straight
@@ -656,8 +662,8 @@ modErrorHandler:
 				' inside the frame.
 				iXP = GSGetXP(sXTT(iCountCorrect))
 				iYP = GSGetYP(sYTT(iCountCorrect))
-				'(there are two parts to the following statement
-				If iXP >= iFrame1 And iXP <= PictureBoxGraphMain.ClientSize.Width - iFrame1 And iYP >= iFrame1 And iYP <= PictureBoxGraphMain.ClientSize.Height - iFrame1 Or iXP2 >= iFrame1 And iXP2 <= PictureBoxGraphMain.ClientSize.Width - iFrame2 And iYP2 >= iFrame1 And iYP2 <= PictureBoxGraphMain.ClientSize.Height - iFrame2 Then
+				'(the following statement tests the point position only
+				If iXP >= iFrame1 And iXP <= PictureBoxGraphMain.ClientSize.Width - iFrame1 And iYP >= iFrame1 And iYP <= PictureBoxGraphMain.ClientSize.Height - iFrame1 Then
 					Call PBDrawGraphPoint()
 				End If
 			Next
