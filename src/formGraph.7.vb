@@ -421,8 +421,8 @@ ErrorFormGraph:
 
         On Error GoTo ErrorFormGraph
 
-        ' A Static initializer runs only once, so this keeps the message text from the first call
-        ' and reuses it on every later call.
+        ' A Static variable keeps its value between calls, so the message saved when click editing
+        ' starts is still there to restore on the second call.
         Static cGraphMessageSave As String = LabelGraphMessage.Text
 
         ' Insert mode 1 edits by typed values in a dialog; mode 2 edits by a click on the graph.
@@ -466,6 +466,7 @@ ErrorFormGraph:
             If iEditFlag = 0 Then
 
                 iEditMouseX = 0 : iEditMouseY = 0
+                cGraphMessageSave = LabelGraphMessage.Text
                 PanelGraphButtonsMain.Enabled = False : PanelGraphButtonsGrid.Enabled = False
                 PanelGraphButtonsCursor.Enabled = False : tbrGraph.Enabled = False
 
