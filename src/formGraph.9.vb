@@ -110,8 +110,8 @@ Partial Public Class formGraph
         b2 = sGraphMessageValueX2
         c2 = sGraphMessageValueStep
         NewNum = iGraphMessageValueNum
-        ' Old count plus new count marks the end of the tail that is cleared after a replace.
-        NewValue3 = iXYNum + NewNum
+        ' Old count plus new count plus one marks the end of the tail that is cleared after a replace.
+        NewValue3 = iXYNum + NewNum + 1
 
         LabelGraphMessage.Text = "Drawing Original Data..."
         ' The original data are drawn with graph type 1, and the user's type is restored before
