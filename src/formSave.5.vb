@@ -477,10 +477,11 @@ ErrorHandler:
 
         ' CheckFileExists makes the dialog refuse names that don't exist, so OK always means an
         ' existing file.
+        Dim StrInp As StreamReader = Nothing
         Dim testdialogresult As DialogResult = OpenFileDialog1.ShowDialog()
         If testdialogresult = Windows.Forms.DialogResult.OK Then
 
-            Dim StrInp As New StreamReader(OpenFileDialog1.FileName)
+            StrInp = New StreamReader(OpenFileDialog1.FileName)
             Dim v As Integer
 
             Dim StrTemp As String = StrInp.ReadLine()
@@ -519,6 +520,7 @@ ErrorHandler:
 ErrorHandler:
 
         cLocation = "formSave: ShowLoadGelPositions"
+        If StrInp IsNot Nothing Then StrInp.Close()
         GeneralErrorHandler()
 
     End Sub
@@ -596,10 +598,11 @@ ErrorHandler:
         OpenFileDialog1.Multiselect = False
 
 
+        Dim StrInp As StreamReader = Nothing
         Dim testdialogresult As DialogResult = OpenFileDialog1.ShowDialog()
         If testdialogresult = Windows.Forms.DialogResult.OK Then
 
-            Dim StrInp As New StreamReader(OpenFileDialog1.FileName)
+            StrInp = New StreamReader(OpenFileDialog1.FileName)
 
             Dim StrTemp As String = StrInp.ReadLine()
 
@@ -637,6 +640,7 @@ ErrorHandler:
 ErrorHandler:
 
         cLocation = "formSave: ShowLoadGelCalibration"
+        If StrInp IsNot Nothing Then StrInp.Close()
         GeneralErrorHandler()
 
     End Sub
