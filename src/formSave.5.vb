@@ -6,6 +6,7 @@ Partial Public Class formSave
     Private Sub ShowSaveXY()
 
         On Error GoTo ErrorHandler
+        Dim StrOut As System.IO.StreamWriter = Nothing
 
         Dim StrTemp As String = ""
 
@@ -52,7 +53,7 @@ Partial Public Class formSave
             ' JCAMP panel is confirmed.
             If SaveFileDialog1.FilterIndex = 1 Or SaveFileDialog1.FilterIndex = 2 Then
 
-                Dim StrOut As New System.IO.StreamWriter(SaveFileDialog1.FileName)
+                StrOut = New System.IO.StreamWriter(SaveFileDialog1.FileName)
                 Dim v As Integer
 
                 Me.Cursor = Cursors.WaitCursor
@@ -157,16 +158,18 @@ ErrorHandler:
 
         cLocation = "formSave: ShowSaveXY"
         SaveErrorHandler()
+        If StrOut IsNot Nothing Then CloseWriterAfterError(StrOut)
 
     End Sub
 
     Private Sub ButtonJCAMPOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonJCAMPOK.Click
 
         On Error GoTo ErrorHandler
+        Dim StrOut As System.IO.StreamWriter = Nothing
 
         ' The file name comes from the dialog shown in ShowSaveXY. Nothing between that dialog and
         ' this click may change SaveFileDialog1.FileName, or the spectrum goes to another file.
-        Dim StrOut As New System.IO.StreamWriter(SaveFileDialog1.FileName)
+        StrOut = New System.IO.StreamWriter(SaveFileDialog1.FileName)
         Dim v As Integer
 
         Me.Cursor = Cursors.WaitCursor
@@ -221,6 +224,7 @@ ErrorHandler:
 
         cLocation = "formSave: ButtonJCAMPOK_Click"
         GeneralErrorHandler()
+        If StrOut IsNot Nothing Then CloseWriterAfterError(StrOut)
 
     End Sub
 
@@ -231,6 +235,7 @@ ErrorHandler:
     Private Sub ShowSaveXYAxis()
 
         On Error GoTo ErrorHandler
+        Dim StrOut As System.IO.StreamWriter = Nothing
 
         Me.Text = "Save Axis Setup Parameters"
         SaveFileDialog1.Title = "Save Axis Setup Parameters"
@@ -250,7 +255,7 @@ ErrorHandler:
 
             If SaveFileDialog1.FilterIndex = 1 Then
 
-                Dim StrOut As New System.IO.StreamWriter(SaveFileDialog1.FileName)
+                StrOut = New System.IO.StreamWriter(SaveFileDialog1.FileName)
                 Dim v As Integer
 
                 Me.Cursor = Cursors.WaitCursor
@@ -386,6 +391,7 @@ ErrorHandler:
 
         cLocation = "formSave: ShowSaveXYAxis"
         SaveErrorHandler()
+        If StrOut IsNot Nothing Then CloseWriterAfterError(StrOut)
 
     End Sub
 
@@ -396,6 +402,7 @@ ErrorHandler:
         ' *********************************************************************************************
 
         On Error GoTo ErrorHandler
+        Dim StrOut As System.IO.StreamWriter = Nothing
 
         Me.Text = "Save " & cGelModeText1 & " Positions"
         SaveFileDialog1.Title = "Save " & cGelModeText1 & " Positions"
@@ -411,7 +418,7 @@ ErrorHandler:
 
             If SaveFileDialog1.FilterIndex = 1 Then
 
-                Dim StrOut As New System.IO.StreamWriter(SaveFileDialog1.FileName)
+                StrOut = New System.IO.StreamWriter(SaveFileDialog1.FileName)
 
                 Dim v As Integer
 
@@ -455,6 +462,7 @@ ErrorHandler:
 
         cLocation = "formSave: ShowSaveGelPositions"
         SaveErrorHandler()
+        If StrOut IsNot Nothing Then CloseWriterAfterError(StrOut)
 
     End Sub
 
@@ -532,6 +540,7 @@ ErrorHandler:
         ' *********************************************************************************************
 
         On Error GoTo ErrorHandler
+        Dim StrOut As System.IO.StreamWriter = Nothing
 
         Me.Text = "Save Intensity Calibration Data"
         SaveFileDialog1.Title = "Save Intensity Calibration Data"
@@ -547,7 +556,7 @@ ErrorHandler:
 
             If SaveFileDialog1.FilterIndex = 1 Then
 
-                Dim StrOut As New System.IO.StreamWriter(SaveFileDialog1.FileName)
+                StrOut = New System.IO.StreamWriter(SaveFileDialog1.FileName)
 
                 Me.Cursor = Cursors.WaitCursor
 
@@ -578,6 +587,7 @@ ErrorHandler:
 
         cLocation = "formSave: ShowSaveGelCalibration"
         SaveErrorHandler()
+        If StrOut IsNot Nothing Then CloseWriterAfterError(StrOut)
 
     End Sub
 
@@ -653,6 +663,7 @@ ErrorHandler:
 
 
         On Error GoTo ErrorHandler
+        Dim StrOut As System.IO.StreamWriter = Nothing
 
         Me.Text = "Save Density Profile as (x,y) Data"
         SaveFileDialog1.Title = "Save Density Profile as (x,y) Data"
@@ -667,7 +678,7 @@ ErrorHandler:
 
             If SaveFileDialog1.FilterIndex = 1 Or SaveFileDialog1.FilterIndex = 2 Then
 
-                Dim StrOut As New System.IO.StreamWriter(SaveFileDialog1.FileName)
+                StrOut = New System.IO.StreamWriter(SaveFileDialog1.FileName)
                 Dim v As Integer
 
                 Me.Cursor = Cursors.WaitCursor
@@ -711,6 +722,7 @@ ErrorHandler:
 
         cLocation = "formSave: ShowSaveGelDensity"
         SaveErrorHandler()
+        If StrOut IsNot Nothing Then CloseWriterAfterError(StrOut)
 
     End Sub
 

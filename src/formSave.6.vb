@@ -17,6 +17,7 @@ Partial Public Class formSave
 
         Dim cMessage As String = ""
         Dim cDelimeter As String = ""
+        Dim newFile As System.IO.StreamWriter = Nothing
 
         Me.Text = "Save gel Data"
         SaveFileDialog1.Title = "Save gel Data"
@@ -39,7 +40,7 @@ Partial Public Class formSave
             ' Stored so the next save starts with the same delimiter.
             iFilterIndexFlag = SaveFileDialog1.FilterIndex
 
-            Dim newFile = New System.IO.StreamWriter(SaveFileDialog1.FileName)
+            newFile = New System.IO.StreamWriter(SaveFileDialog1.FileName)
 
             Me.Cursor = Cursors.WaitCursor
 
@@ -118,7 +119,15 @@ Partial Public Class formSave
 ErrorHandler:
         cLocation = "formSave: ShowSaveGel"
         SaveErrorHandler()
+        If newFile IsNot Nothing Then CloseWriterAfterError(newFile)
 
+    End Sub
+
+    Private Sub CloseWriterAfterError(ByVal writer As System.IO.StreamWriter)
+        Try
+            writer.Close()
+        Catch
+        End Try
     End Sub
 
 End Class
