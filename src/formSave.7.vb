@@ -30,6 +30,7 @@ Partial Public Class formSave
         Dim sng3 As Single
         Dim sng4 As Single
         Dim sReadLine As String = ""
+        Dim sfileOpen As System.IO.StreamReader = Nothing
         ' One file number serves all three FileOpen calls below. This works only because each
         ' FileClose runs before the next open.
         iFile = FreeFile()
@@ -104,6 +105,7 @@ Partial Public Class formSave
                     Exit Sub
                 End If
                 Dim sfileRead As New System.IO.StreamReader(OpenFileDialog1.FileName)
+                sfileOpen = sfileRead
                 sSaveLine = sfileRead.ReadLine()
                 sfileRead.Close()
                 If sSaveLine = "" Or VB.Left(sSaveLine, 2) = "" Then
@@ -151,6 +153,7 @@ Partial Public Class formSave
                 ' The loop below counts iXYNum up from its current value, so it must be zero here.
                 ClearXYData()
                 Dim sfileRead2 As New System.IO.StreamReader(OpenFileDialog1.FileName)
+                sfileOpen = sfileRead2
                 'lines header
                 For ii = 1 To iFileOldVar2
                     sSaveLine = sfileRead2.ReadLine()
@@ -185,6 +188,7 @@ Partial Public Class formSave
                         ' and fails IsNumeric.
                         If Mid(sSaveLine, iComma, 1) = vbTab Or (iNumberFormat = 0 And Mid(sSaveLine, iComma, 1) = ",") Then
                             If Not IsNumeric(VB.Left(sSaveLine, iComma - 1)) Or Not IsNumeric(Mid(sSaveLine, iComma + 1, Len(sSaveLine) - iComma)) Then
+                                sfileRead2.Close()
                                 MessageBox.Show("File contains non-numeric characters." & vbCrLf & vbCrLf & "Load (x,y) Data Canceled!", "Load (x,y) Data", MessageBoxButtons.OK, MessageBoxIcon.Error)
                                 ClearXYData()
                                 CloseFormSave()
@@ -223,6 +227,7 @@ Partial Public Class formSave
                 End If
                 ClearXYData()
                 Dim sfileRead As New System.IO.StreamReader(OpenFileDialog1.FileName)
+                sfileOpen = sfileRead
                 Me.Cursor = Cursors.WaitCursor
                 For ii = 1 To 11
                     sSaveLine = sfileRead.ReadLine()
@@ -334,6 +339,8 @@ Partial Public Class formSave
         Exit Sub
 ' Any runtime error in the load jumps here and is reported with this location.
 ErrorHandler:
+        FileClose(iFile)
+        If sfileOpen IsNot Nothing Then sfileOpen.Close()
         cLocation = "formSave: ShowLoadXY"
         GeneralErrorHandler()
     End Sub
