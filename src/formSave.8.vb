@@ -33,6 +33,8 @@ Partial Public Class formSave
         Dim iRColor As Integer = 0
         Dim iGColor As Integer = 0
         Dim iBColor As Integer = 0
+        Dim sReader1 As StreamReader = Nothing
+        Dim sReader2 As StreamReader = Nothing
         Me.Text = "Load Axis Setup Parameters"
         OpenFileDialog1.Title = "Load Axis Setup Parameters"
         OpenFileDialog1.FileName = ""
@@ -43,7 +45,7 @@ Partial Public Class formSave
         'OPEN FILE DIALOG BOX FOR INPUT
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             'FIRST, JUST CHECK HEADER RECORDS FOR MODE ONLY TO LOAD (AND IGNORE AXIS, RANGE AND COORD RECORDS)
-            Dim sReader1 As New StreamReader(OpenFileDialog1.FileName)
+            sReader1 = New StreamReader(OpenFileDialog1.FileName)
             If sReader1.ReadLine <> "SETUP INFO BEGIN" Then
                 MessageBox.Show("This file is not a valid Axis Setup Parameter file. Loading Canceled!", "Load Axis Setup Parameters", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 sReader1.Close()
@@ -97,7 +99,7 @@ Partial Public Class formSave
                 MessageBox.Show("Note: The current " + cErrorInfo + " does not match the saved " + cErrorInfo + "." & vbCrLf & vbCrLf + "Switching to saved " + cErrorInfo + ".", "Setup Parameter Change", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
             'NOW, RELOAD ALL AXIS PARAMETER VARIABLES
-            Dim sReader2 As New StreamReader(OpenFileDialog1.FileName)
+            sReader2 = New StreamReader(OpenFileDialog1.FileName)
             If sReader2.ReadLine <> "SETUP INFO BEGIN" Then
                 MessageBox.Show("This file is not a valid Axis Setup Parameter file. Loading Canceled!", "Load Axis Setup Parameters", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Else
@@ -217,6 +219,8 @@ Partial Public Class formSave
         CloseFormSave()
         Exit Sub
 ErrorHandler:
+        If sReader1 IsNot Nothing Then sReader1.Close()
+        If sReader2 IsNot Nothing Then sReader2.Close()
         cLocation = "formSave: ShowLoadXYAxis"
         Call GeneralErrorHandler()
     End Sub
