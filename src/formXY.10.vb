@@ -29,8 +29,10 @@ Partial Public Class formXY
 
         'need to handle situation where all icons were hidden to show point 
         PBSetupIconRefresh(iCrosshairX, iCrosshairY, iXYPenShift)
+        myBrush.Dispose()
         Exit Sub
 ErrorHandler:
+        If Not myBrush Is Nothing Then myBrush.Dispose()
         cLocation = "formXY: PBDrawPoint3"
         GeneralErrorHandler()
     End Sub
@@ -129,6 +131,7 @@ ErrorHandler:
         LabelXYMessageMain.Text = mytext
         Exit Sub
 ErrorHandler:
+        If Not mytext Is Nothing Then LabelXYMessageMain.Text = mytext
         cLocation = "formXY: PBDrawAllPoints"
         GeneralErrorHandler()
     End Sub
