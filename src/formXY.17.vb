@@ -134,7 +134,7 @@ Partial Public Class formXY
             If iLocalExit = 1 Then Exit Sub
 
             'Search Up A Point Every Vertical Step.
-            If iYA + iTYA > iYPosLLim + 1 Or iYA + iTYA > iYPosLLimDashed + 1 Then DSDigSearchUp()
+            If iYA + iTYA > iYPosLLim - 1 Or iYA + iTYA > iYPosLLimDashed - 1 Then DSDigSearchUp()
 
             DSDigPixelTest()
             If IMGetPixel3() = True Then GoTo 5
@@ -278,7 +278,7 @@ Partial Public Class formXY
             iYAOld = iYATemp2
 
                 'If DataGrid Values IF >= 3 Use Slope Linear Algorithm And iYSlopeM, ELSE Use Straight Line Algorithm (iYSlopeM~ = 0
-                If Abs(iYSlopeM) > 0 And (iYATemp2 + iYSlopeM > iYPosLLim + 1 Or iYATemp2 + iYSlopeM > iYPosLLimDashed + 1) And (iYATemp2 + iYSlopeM < iYPosULim - 1 Or iYATemp2 + iYSlopeM < iYPosULimDashed - 1) Then
+                If Abs(iYSlopeM) > 0 And (iYATemp2 + iYSlopeM > iYPosULim + 1 Or iYATemp2 + iYSlopeM > iYPosULimDashed + 1) And (iYATemp2 + iYSlopeM < iYPosLLim - 1 Or iYATemp2 + iYSlopeM < iYPosLLimDashed - 1) Then
                     If iXYLineDirection = 1 Then
                         iYATemp2 = iYATemp2 + iYSlopeM
                         iXATemp = iXATemp + iXYResolution
