@@ -143,9 +143,8 @@ ErrorHandler:
                     iXYLineSide = 1
                     XYMenuCheck()
                 End If
-            End If
             ' A point below the divider is moved up by iLineThickness and the side becomes 2.
-            If iYATemp > iYPosDivider Then
+            ElseIf iYATemp > iYPosDivider Then
                 iYATemp = iYATemp - iLineThickness
                 If iXYLineSide <> 2 Then
                     iXYLineSide = 2
@@ -232,7 +231,7 @@ ErrorHandler:
                         Exit Sub
                     End If
                 End If
-                If iSearchVar3 = 1 And (iSearchVar2 / iSearchVar1 <= 1.5 Or iSearchVar2 / iSearchVar1 < 1 / 1.5) Then
+                If iSearchVar3 = 1 And (iSearchVar2 / iSearchVar1 <= 1.5 And iSearchVar2 / iSearchVar1 >= 1 / 1.5) Then
                     iSearchVar3 = 2
                 End If
             End If
