@@ -196,10 +196,10 @@ LOOP4:
         If iXYLineSide = 1 Then iTYA = z4 - iYA - iXYResolution
         If iXYLineSide = 2 Then iTYA = z4 - iYA + iXYResolution
 
-        ' Sweeps from z4 toward z2 one resolution step at a time, Abs(z4 - z2) + 1 times,
-        ' collecting every set pixel. If none is found, iRasterT1 stays 0 and the symbol is
+        ' Sweeps from z4 toward z2 one resolution step at a time, Abs(z4 - z2) \ iXYResolution + 1
+        ' times, collecting every set pixel. If none is found, iRasterT1 stays 0 and the symbol is
         ' complete.
-        For i3 = 1 To Math.Abs(z4 - z2) + 1
+        For i3 = 1 To Math.Abs(z4 - z2) \ iXYResolution + 1
             If iLocalExit = 1 Then Exit Sub
 
             If iXYLineSide = 1 Then iTYA = iTYA + iXYResolution
