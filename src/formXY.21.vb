@@ -32,7 +32,7 @@ Partial Public Class formXY
                 GridXYSetup.Item(1, iIconDataRow - 1).Value = CStr(iImageHeight - (iYPosColor + 1))
             End If
         End If
-        If iXPosColorGrid <> 0 Or iXPosColorGrid <> 0 Then
+        If iXPosColorGrid <> 0 Or iYPosColorGrid <> 0 Then
             DrawSetupGridColor()
             GridXYSetup.Item(0, iIconGridRow - 1).Value = CStr(iXPosColorGrid)
             GridXYSetup.Item(1, iIconGridRow - 1).Value = CStr(iImageHeight - (iYPosColorGrid + 1))
@@ -81,48 +81,48 @@ Partial Public Class formXY
             GridXYSetup.Item(1, iIconTiltRow - 1).Value = "n/a"
             GridXYSetup.Item(2, iIconTiltRow - 1).Value = (sThetaDegrees * -1).ToString("0.00")
         End If
-        If iIconULimRow <> 0 And (iXPosULim <> 0 Or iXPosULim <> 0) Then
+        If iIconULimRow <> 0 And (iXPosULim <> 0 Or iYPosULim <> 0) Then
             GridXYSetup.Item(0, iIconULimRow - 1).Value = CStr(iXPosULim)
             GridXYSetup.Item(1, iIconULimRow - 1).Value = CStr(iImageHeight - (iYPosULim + 1))
             GridXYSetup.Item(2, iIconULimRow - 1).Value = "n/a"
         End If
-        If iIconLLimRow <> 0 And (iXPosLLim <> 0 Or iXPosLLim <> 0) Then
+        If iIconLLimRow <> 0 And (iXPosLLim <> 0 Or iYPosLLim <> 0) Then
             GridXYSetup.Item(0, iIconLLimRow - 1).Value = CStr(iXPosLLim)
             GridXYSetup.Item(1, iIconLLimRow - 1).Value = CStr(iImageHeight - (iYPosLLim + 1))
             GridXYSetup.Item(2, iIconLLimRow - 1).Value = "n/a"
         End If
-        If iIconFlatRow <> 0 And (iXPosFlat <> 0 Or iXPosFlat <> 0) Then
+        If iIconFlatRow <> 0 And (iXPosFlat <> 0 Or iYPosFlat <> 0) Then
             GridXYSetup.Item(0, iIconFlatRow - 1).Value = CStr(iXPosFlat)
             GridXYSetup.Item(1, iIconFlatRow - 1).Value = CStr(iImageHeight - (iYPosFlat + 1))
             GridXYSetup.Item(2, iIconFlatRow - 1).Value = CStr(iLineThickness)
         End If
-        If iIconFlatGridRow <> 0 And (iXPosFlatGrid <> 0 Or iXPosFlatGrid <> 0) Then
+        If iIconFlatGridRow <> 0 And (iXPosFlatGrid <> 0 Or iYPosFlatGrid <> 0) Then
             GridXYSetup.Item(0, iIconFlatGridRow - 1).Value = CStr(iXPosFlatGrid)
             GridXYSetup.Item(1, iIconFlatGridRow - 1).Value = CStr(iImageHeight - (iYPosFlatGrid + 1))
             ' This shows data and grid line thickness as "data : grid", for example "3 : 1".
             GridXYSetup.Item(2, iIconFlatGridRow - 1).Value = Trim(iDataLineThickness) & " : " & Trim(iGridLineThickness)
         End If
-        If iIconLLeftRow <> 0 And (iXPosLLeft <> 0 Or iXPosLLeft <> 0) Then
+        If iIconLLeftRow <> 0 And (iXPosLLeft <> 0 Or iYPosLLeft <> 0) Then
             GridXYSetup.Item(0, iIconLLeftRow - 1).Value = CStr(iXPosLLeft)
             GridXYSetup.Item(1, iIconLLeftRow - 1).Value = CStr(iImageHeight - (iYPosLLeft + 1))
             GridXYSetup.Item(2, iIconLLeftRow - 1).Value = "n/a"
         End If
-        If iIconURightRow <> 0 And (iXPosURight <> 0 Or iXPosURight <> 0) Then
+        If iIconURightRow <> 0 And (iXPosURight <> 0 Or iYPosURight <> 0) Then
             GridXYSetup.Item(0, iIconURightRow - 1).Value = CStr(iXPosURight)
             GridXYSetup.Item(1, iIconURightRow - 1).Value = CStr(iImageHeight - (iYPosURight + 1))
             GridXYSetup.Item(2, iIconURightRow - 1).Value = "n/a"
         End If
-        If iIconBeginRow <> 0 And (iXPosBegin <> 0 Or iXPosBegin <> 0) Then
+        If iIconBeginRow <> 0 And (iXPosBegin <> 0 Or iYPosBegin <> 0) Then
             GridXYSetup.Item(0, iIconBeginRow - 1).Value = CStr(iXPosBegin)
             GridXYSetup.Item(1, iIconBeginRow - 1).Value = CStr(iImageHeight - (iYPosBegin + 1))
             GridXYSetup.Item(2, iIconBeginRow - 1).Value = "n/a"
         End If
-        If iIconEndRow <> 0 And (iXPosEnd <> 0 Or iXPosEnd <> 0) Then
+        If iIconEndRow <> 0 And (iXPosEnd <> 0 Or iYPosEnd <> 0) Then
             GridXYSetup.Item(0, iIconEndRow - 1).Value = CStr(iXPosEnd)
             GridXYSetup.Item(1, iIconEndRow - 1).Value = CStr(iImageHeight - (iYPosEnd + 1))
             GridXYSetup.Item(2, iIconEndRow - 1).Value = "n/a"
         End If
-        If iIconDividerRow <> 0 And (iXPosDivider <> 0 Or iXPosDivider <> 0) Then
+        If iIconDividerRow <> 0 And (iXPosDivider <> 0 Or iYPosDivider <> 0) Then
             GridXYSetup.Item(0, iIconDividerRow - 1).Value = CStr(iXPosDivider)
             GridXYSetup.Item(1, iIconDividerRow - 1).Value = CStr(iImageHeight - (iYPosDivider + 1))
             GridXYSetup.Item(2, iIconDividerRow - 1).Value = "n/a"
