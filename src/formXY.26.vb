@@ -356,7 +356,7 @@ ErrorHandler:
         If (iXYScanModeValue = 3 Or iXYScanModeValue = 6) And iXYLineSideTemp <> 0 Then iXYLineSide = iXYLineSideTemp
         If (iXYScanModeValue = 3 Or iXYScanModeValue = 6) And iXYLineDirectionTemp <> 0 Then iXYLineDirection = iXYLineDirectionTemp
         ' In scan mode 5 the scale type is taken back from iXYScaleTypeTemp.
-        If iXYScanModeValue = 5 And iXYScaleType <> 0 Then iXYScaleType = iXYScaleTypeTemp
+        If iXYScanModeValue = 5 And iXYScaleTypeTemp <> 0 Then iXYScaleType = iXYScaleTypeTemp
 
 
         If cDigMode = "D" And iXYColorType <> 4 Then ' This is for when the cancel button is selected.
