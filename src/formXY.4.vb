@@ -422,7 +422,9 @@ ErrorHandler:
             ImagemanXYMain.Images.ProcessImage(processor)
             ImagemanXYMain.Refresh()
         End If
+        Dim bmpOld As IDisposable = bmpGetPixel
         bmpGetPixel = ImagemanXYMain.Images.CurrentImage.GetBitmapImage
+        If Not bmpOld Is Nothing AndAlso Not bmpOld Is bmpGetPixel Then bmpOld.Dispose()
         Exit Sub
 ErrorHandler:
         cLocation = "formXY: IMProcessImage"
