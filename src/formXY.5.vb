@@ -32,7 +32,7 @@ Partial Public Class formXY
         iRGBDemoCheck = iRGB4
 
         'Invert as necessary
-        If iXYColorType = 2 Then 'gray scale image color type
+        If iXYColorType = 2 Or (iXYColorType = 4 And iXYImageColorType = 2) Then 'gray scale image color type
             iRGB4 = 255 - iRGB4
             iRGB5 = 255 - iRGB5
             iRGB6 = 255 - iRGB6
@@ -64,7 +64,7 @@ PROC_ERR:
 
         If (imScaleLeft + iIMWidthHalf) < 0 Or (imScaleLeft + iIMWidthHalf) >= bmpGetPixel.Width Or (imScaleTop + iIMHeightHalf) < 0 Or (imScaleTop + iIMHeightHalf) >= bmpGetPixel.Height Then
             'invalid pixel value, set color and grayscale values to 0
-            iRGB4 = 0 : iRGB5 = 0 : iRGB6 = 0
+            iRGB4A = 0 : iRGB5A = 0 : iRGB6A = 0
             sGPA = 0
             Exit Sub
         End If
