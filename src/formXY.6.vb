@@ -38,6 +38,7 @@ Private Sub PBCreateMainBitmapTest()
         pbBitmapTest.Image = Nothing
     End If
     Me.Controls.Remove(pbBitmapTest)
+    pbBitmapTest.Dispose()
     ' Recording the passed size lets later calls at this size or smaller skip the test.
     iTestMemoryWidth = PictureBoxXYMain.ClientSize.Width
     iTestMemoryHeight = PictureBoxXYMain.ClientSize.Height
@@ -58,6 +59,7 @@ MemoryAlert:
     ' The error state is cleared before the fallback runs.
     Err.Clear()
     Me.Controls.Remove(pbBitmapTest)
+    pbBitmapTest.Dispose()
     ' Falls back to the 1x view through the same handler as the menu item, with no sender.
     mnuXYView1_Click(Nothing, System.EventArgs.Empty)
 End Sub
