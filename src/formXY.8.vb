@@ -287,8 +287,13 @@ ErrorHandler:
             If imScaleLeft + iIMWidthHalf < 0 Or imScaleLeft + iIMWidthHalf >= bmpGetPixel.Width Or imScaleTop + iIMHeightHalf < 0 Or imScaleTop + iIMHeightHalf >= bmpGetPixel.Height Then 'DS begin - out of range
                 iZoomBoxFlag = 1
                 IMZoomBoxWarning()
-                iXPosColor = 0
-                iYPosColor = 0
+                If pbSender Is IconGrid Then
+                    iXPosColorGrid = 0
+                    iYPosColorGrid = 0
+                Else
+                    iXPosColor = 0
+                    iYPosColor = 0
+                End If
                 GridXYSetup.Item(0, iGridRow - 1).Value = ""
                 GridXYSetup.Item(1, iGridRow - 1).Value = ""
                 GridXYSetup.Item(2, iGridRow - 1).Style.BackColor = GridXYSetup.Item(0, iGridRow - 1).Style.BackColor
@@ -580,7 +585,7 @@ ErrorHandler:
                 pbPaintSender.Width - 31, pbPaintSender.Height - 31, _
                 Color.Transparent)
         End If
-        If pbPaintSender Is IconURight And (iXPosURight = 0 And iYPosURight = 0) Then
+        If pbPaintSender Is IconURight And pbSender IsNot IconURight And (iXPosURight = 0 And iYPosURight = 0) Then
             ControlPaint.DrawImageDisabled(e.Graphics, My.Resources.xySetupIconArrow, _
                 pbPaintSender.Width - 31, pbPaintSender.Height - 31, _
                 Color.Transparent)
