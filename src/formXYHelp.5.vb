@@ -526,7 +526,7 @@ Partial Public Class formXYHelp
                 Case "mnuHelpXYSetDataLineColor"
                     PictureBoxHelpGeneral.Image = My.Resources.xyHelpLineColor
                     LabelHelpGeneral1.Text = "Set Data Line Color"
-                    LabelHelpGeneral2.Text = "Use this option to change/set the current pixel color that the software accepts as data." & vbCrLf & vbCrLf & "This option is useful for selecting a particular colored data line to digitize among "
+                    LabelHelpGeneral2.Text = "Use this option to change/set the current pixel color that the software accepts as data." & vbCrLf & vbCrLf & "This option is useful for selecting a particular colored data line to digitize among multiple colored data lines."
 
                 Case "mnuHelpXYSetScreenColors"
                     PictureBoxHelpGeneral.Image = My.Resources.xyHelpColors
