@@ -27,8 +27,8 @@ Partial Public Class formXYMessages
 
     Private Sub PictureBoxXYSetColors3_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBoxXYSetColors3.MouseDown
         ' Sizes start at 1, hence Ceiling: x 1 to 18 gives 1, and x 19 to 36 gives 2. A click at
-        ' exactly x = 0 gives 0.
-        iXYPointSize = Ceiling(e.X / 18)
+        ' exactly x = 0 also gives 1.
+        iXYPointSize = Max(1, Ceiling(e.X / 18))
         SetXYSetColors()
     End Sub
 
