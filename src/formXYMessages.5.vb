@@ -27,9 +27,10 @@ Partial Public Class formXYMessages
             If sYTT(z) > sBarYMax Then sBarYMax = sYTT(z)
         Next z
 
-        ' A zero-width range is widened by 10 percent so Start and Stop can differ. Example: 10
-        ' and 10 become 10 and 11.
-        If sBarXmin = sBarXmax Then sBarXmax = 1.1 * sBarXmin
+        ' A zero-width range is widened by 10 percent of its size, or by 1 when that adds nothing,
+        ' so Start and Stop can differ. Example: 10 and 10 become 10 and 11.
+        If sBarXmin = sBarXmax Then sBarXmax = sBarXmin + 0.1 * Math.Abs(sBarXmin)
+        If sBarXmin = sBarXmax Then sBarXmax = sBarXmin + 1
         If sBarYMin = sBarYMax Then sBarYMax = 1.1 * sBarYMin
     
         Me.Cursor = Cursors.Default
@@ -509,12 +510,12 @@ ErrorHandler:
 
     Private Sub PictureBoxGraphSetColors7_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles PictureBoxGraphSetColors7.MouseDown
         ' Ceiling maps X = 1 to 18 to size 1 and X = 40 to size 3.
-        iGraphPointSize = Math.Ceiling(e.X / 18)
+        iGraphPointSize = Math.Max(1, Math.Ceiling(e.X / 18))
         SetGraphSetColors()
     End Sub
 
     Private Sub PictureBoxGraphSetColors8_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles PictureBoxGraphSetColors8.MouseDown
-        iGraphLineSize = Math.Ceiling(e.X / 18)
+        iGraphLineSize = Math.Max(1, Math.Ceiling(e.X / 18))
         SetGraphSetColors()
     End Sub
 
