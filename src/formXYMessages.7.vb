@@ -190,7 +190,7 @@ Partial Class formXYMessages
         LabelMainBypass5.Font = New System.Drawing.Font(LabelMainBypass5.Font.Name, LabelMainBypass5.Font.Size / modGlobals.sSystemDpiRatio, LabelMainBypass5.Font.Style)
         LabelMainBypass6.Font = New System.Drawing.Font(LabelMainBypass6.Font.Name, LabelMainBypass6.Font.Size / modGlobals.sSystemDpiRatio, LabelMainBypass6.Font.Style)
         TextBoxMainBypass1.Font = New System.Drawing.Font(TextBoxMainBypass1.Font.Name, TextBoxMainBypass1.Font.Size / modGlobals.sSystemDpiRatio, TextBoxMainBypass1.Font.Style)
-        TextBoxMainBypass1.Font = New System.Drawing.Font(TextBoxMainBypass1.Font.Name, TextBoxMainBypass1.Font.Size / modGlobals.sSystemDpiRatio, TextBoxMainBypass1.Font.Style)
+        TextBoxMainBypass2.Font = New System.Drawing.Font(TextBoxMainBypass2.Font.Name, TextBoxMainBypass2.Font.Size / modGlobals.sSystemDpiRatio, TextBoxMainBypass2.Font.Style)
         ButtonMainBypassOK.Font = New System.Drawing.Font(ButtonMainBypassOK.Font.Name, ButtonMainBypassOK.Font.Size / modGlobals.sSystemDpiRatio, ButtonMainBypassOK.Font.Style)
         ButtonMainBypassCancel.Font = New System.Drawing.Font(ButtonMainBypassCancel.Font.Name, ButtonMainBypassCancel.Font.Size / modGlobals.sSystemDpiRatio, ButtonMainBypassCancel.Font.Style)
         LabelStartupGraphHelpTitle.Font = New System.Drawing.Font(LabelStartupGraphHelpTitle.Font.Name, LabelStartupGraphHelpTitle.Font.Size / modGlobals.sSystemDpiRatio, LabelStartupGraphHelpTitle.Font.Style)
