@@ -153,8 +153,8 @@ RadioButtonAngleUnits1.Click, RadioButtonAngleUnits2.Click
 					If iXYImageColorType = 2 Then
 						iMessageButton = MessageBox.Show("The current image is a Grayscale image." & vbNewLine & vbNewLine & "This image cannot be converted to Color.", "Color Type Alert", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 					End If
-					' And binds tighter than Or here too: (unknown and No) or (line art and OK).
-					If iXYImageColorType = 0 And iMessageButton = vbNo Or iXYImageColorType = 1 And iMessageButton = vbOK Then
+					' And binds tighter than Or here too: (unknown and No) or (line art or grayscale and OK).
+					If iXYImageColorType = 0 And iMessageButton = vbNo Or (iXYImageColorType = 1 Or iXYImageColorType = 2) And iMessageButton = vbOK Then
 						iXYImageColorTypeTemp = 0
 						If iXYColorType = 1 Then
 							RadioButtonColorType1.Checked = True
@@ -213,8 +213,8 @@ RadioButtonAngleUnits1.Click, RadioButtonAngleUnits2.Click
 			SetOptionsTextEnabled()
 		ElseIf sender Is RadioButtonGridLine2 Then 
 			If PanelXYSetupOptions.Visible And iXYGridFilter = 2 Then Exit Sub
-			' Outside digitize mode "D", or while the form is hidden, this branch sets nothing, so
-			' iXYGridFilter keeps its old value.
+			' Outside digitize mode "D" the filter is set without a warning. In digitize mode while
+			' the form is hidden, this branch sets nothing, so iXYGridFilter keeps its old value.
 			If cDigMode = "D" And Me.Visible Then
 				'Warn user about color type
 				If iXYImageColorType = 0 Or iXYImageColorType = 1 Or iXYImageColorType = 3 Then
@@ -242,6 +242,8 @@ RadioButtonAngleUnits1.Click, RadioButtonAngleUnits2.Click
 						Exit Sub
 					End If
 				End If
+			End If
+			If cDigMode <> "D" Or Me.Visible Then
 				' iSkip = 1 makes the RadioButtonColorType2 branch return at once if it runs while
 				' the grayscale button is checked here. Without it, the grayscale conversion
 				' prompt would show a second time. It must be set back to 0 afterwards, or later
