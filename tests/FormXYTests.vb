@@ -474,10 +474,10 @@ Public Class FormXYTests
                        DigitizeByClicks(f, Nothing, New Point(100, 80), New Point(60, 110))
                        Dim lSeen As New List(Of String)
                        Dim tModal As Timer = AnswerModals(Sub(fm)
-                                                              If TypeOf fm Is formGraph Then
+                                                              If TypeOf fm Is formGraph AndAlso Not lSeen.Contains("formGraph|" & iXYNum) Then
                                                                   lSeen.Add("formGraph|" & iXYNum)
                                                                   Ui.Invoke(fm, "mnuGraphExitToDigitizingScreen_Click", Nothing, EventArgs.Empty)
-                                                              ElseIf TypeOf fm Is formSave AndAlso cSavePage = "CopyXY" AndAlso CType(fm, formSave).DataGridViewXY.RowCount > 0 Then
+                                                              ElseIf TypeOf fm Is formSave AndAlso cSavePage = "CopyXY" AndAlso CType(fm, formSave).DataGridViewXY.RowCount > 0 AndAlso CType(fm, formSave).DataGridViewXY.Cursor Is Cursors.Default Then
                                                                   lSeen.Add("CopyXY rows " & CType(fm, formSave).DataGridViewXY.RowCount)
                                                                   CType(fm, formSave).DataGridViewXY.SelectAll()
                                                                   Ui.Click(CType(fm, formSave).ButtonViewXYCopy)
