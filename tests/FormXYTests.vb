@@ -578,6 +578,8 @@ Public Class FormXYTests
                        ' The colours page is closed with the red points its OK would store.
                        Dim tModal As Timer = AnswerModals(Sub(fm)
                                                               If cMessagePage = "XYSetColors" Then
+                                                                  ' The size strip's leftmost column is size 1.
+                                                                  Ui.Invoke(CType(fm, formXYMessages).PictureBoxXYSetColors3, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 5, 0))
                                                                   iXYPointColor = 12
                                                                   fm.Close()
                                                               ElseIf cMessagePage = "XYSlideIcons" Then
@@ -593,6 +595,7 @@ Public Class FormXYTests
                        End Try
                        Dim xyBrush As SolidBrush = CType(Ui.GetValue(f, "xyBrush"), SolidBrush)
                        Assert.Equal(Color.Red.ToArgb(), xyBrush.Color.ToArgb())
+                       Assert.Equal(1, iXYPointSize)
                        Assert.Equal(1.0!, CType(Ui.GetValue(f, "xyPen"), Pen).Width)
                        Assert.Equal(New Point(30, 130), New Point(iXPosXmin, iYPosXmin))
                        Assert.Equal(190, iXPosXmax)

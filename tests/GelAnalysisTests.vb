@@ -220,6 +220,19 @@ Public Class GelAnalysisTests
     ' ---------------------------------------------------------------- segments and dot blots
 
     <Fact>
+    Public Sub AnImageNarrowerThanTwentyFiveSamplesOpens()
+        Ui.Run(Sub()
+                   Dim f As formGel = OpenGel(MakeBandImage(12, 40, New Integer(,) {{0, 10, 12, 5, 200}}), 2)
+                   Try
+                       Assert.True(f.Visible)
+                       AssertNoErrors()
+                   Finally
+                       CloseGel(f)
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AnalyzeSegmentsGivesEachBoxItsTotalsSizeMaximumAndPosition()
         Ui.Run(Sub()
                    Dim cImage As String = Nothing

@@ -367,6 +367,37 @@ Public Class GraphSaveTests
     End Sub
 
     <Fact>
+    Public Sub AFlatZeroLineAndItsDerivativeAreGraphedWithoutAnError()
+        Ui.Run(Sub()
+                   SetData(10, Function(i) 0)
+                   Dim g As unscanit_7.formGraph = OpenGraph()
+                   Assert.True(CSng(Ui.GetValue(g, "sGraphYmax")) > CSng(Ui.GetValue(g, "sGraphYmin")))
+                   iGraphDerivativeType = 1
+                   WhenShown("formXYMessages", Sub(f) Ui.Click(CType(f, unscanit_7.formXYMessages).ButtonGraphSmoothDerivOK))
+                   Ui.Click(g.ButtonGraphDerivative)
+                   CloseGraph(g)
+               End Sub, DialogResult.Yes)
+        Assert.DoesNotContain(Ui.Answered, Function(c) c.Contains("error"))
+        Assert.Equal(9, iXYNum)
+        Assert.Equal(0.0!, sYTT(9))
+    End Sub
+
+    <Fact>
+    Public Sub SmoothingFewerPointsThanTheWindowKeepsTheData()
+        Ui.Run(Sub()
+                   SetData(4, Function(i) CSng(i * i))
+                   Dim g As unscanit_7.formGraph = OpenGraph()
+                   iGraphSmoothType = 1
+                   iGraphSmoothNumber = 0
+                   WhenShown("formXYMessages", Sub(f) Ui.Click(CType(f, unscanit_7.formXYMessages).ButtonGraphSmoothDerivOK))
+                   Ui.Click(g.ButtonGraphSmooth)
+                   CloseGraph(g)
+               End Sub, DialogResult.Yes)
+        Assert.Equal(4, iXYNum)
+        Assert.Equal(16.0!, sYTT(4))
+    End Sub
+
+    <Fact>
     Public Sub LeastSquaresParabolaFindsItsCoefficients()
         Ui.Run(Sub()
                    SetData(10, Function(i) CSng(1 + 2 * i + 3 * i * i))

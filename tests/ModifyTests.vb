@@ -111,6 +111,24 @@ Public Class ModifyTests
                End Sub)
     End Sub
 
+    <Theory>
+    <InlineData(DialogResult.Cancel)>
+    <InlineData(DialogResult.Yes)>
+    Public Sub ClosingAModifiedImageStaysOpenOnCancelOrASaveThatDidNotHappen(ByVal answer As DialogResult)
+        Ui.Run(Sub()
+                   Dim f As formModify = OpenModify()
+                   Ui.Click(f.tbrModifyInvert)
+                   ' Yes opens the save dialog, which is cancelled.
+                   If answer = DialogResult.Yes Then Ui.FileAnswers.Enqueue(Nothing)
+                   f.Close()
+                   Ui.Pump(300)
+                   Assert.True(f.Visible)
+                   Assert.True(CBool(Ui.GetValue(f, "bImageModifiedFlag")))
+                   Ui.SetValue(f, "bImageModifiedFlag", False)
+                   CloseModify(f)
+               End Sub, answer)
+    End Sub
+
     <Fact>
     Public Sub ExitPromptsToSaveAModifiedImage()
         Ui.Run(Sub()
