@@ -29,7 +29,7 @@ Public Class DigitizeTests
     ''' <summary>Draws the test graph: the data line (when bLine), 5 x 5 symbols centred on ptSymbols, and a line along the top edge (rows 0-2, when bTopLine).</summary>
     Private Shared Function MakeImage(ByVal bLine As Boolean, ByVal ptSymbols() As Point, Optional ByVal bTopLine As Boolean = False, Optional ByVal iGridGray As Integer = 200, Optional ByVal cLine As Color = Nothing) As String
         If cLine.IsEmpty Then cLine = Color.Black
-        Dim cPath As String = IO.Path.Combine(IO.Path.GetTempPath(), "h8xy-" & Guid.NewGuid().ToString("N") & ".png")
+        Dim cPath As String = IO.Path.Combine(IO.Path.GetTempPath(), "unscanit-xy-" & Guid.NewGuid().ToString("N") & ".png")
         Using bmp As New Bitmap(300, 200, Imaging.PixelFormat.Format24bppRgb)
             For x As Integer = 0 To 299
                 For y As Integer = 0 To 199

@@ -8,7 +8,7 @@ Public Class FormGelTests
 
     ''' <summary>A 400x300 colour test gel the test draws: light background, four dark lanes (a BMP, which stores no resolution).</summary>
     Private Shared Function MakeGelImage() As String
-        Dim cPath As String = IO.Path.Combine(IO.Path.GetTempPath(), "h10gel-" & Guid.NewGuid().ToString("N") & ".bmp")
+        Dim cPath As String = IO.Path.Combine(IO.Path.GetTempPath(), "unscanit-gel-" & Guid.NewGuid().ToString("N") & ".bmp")
         Using bmp As New Bitmap(400, 300, Imaging.PixelFormat.Format24bppRgb)
             Using g As Graphics = Graphics.FromImage(bmp)
                 g.Clear(Color.FromArgb(230, 230, 230))
@@ -448,7 +448,7 @@ Public Class FormGelTests
                    Try
                        DrawBox(f, 40, 40, 80, 250)
                        DrawBox(f, 130, 60, 180, 240)
-                       Dim cFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "h10pos-" & Guid.NewGuid().ToString("N") & ".pos")
+                       Dim cFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "unscanit-pos-" & Guid.NewGuid().ToString("N") & ".pos")
                        Ui.FileAnswers.Enqueue(cFile)
                        Ui.Click(f.tbrGelSaveSegmentPositions)
                        Assert.True(IO.File.Exists(cFile))

@@ -11,7 +11,7 @@ Public Class FormXYTests
 
     ''' <summary>A test graph the test draws: white, black axes from (20,130), a gray grid line.</summary>
     Private Shared Function MakeGraphImage(Optional ByVal iWidth As Integer = 200, Optional ByVal iHeight As Integer = 150, Optional ByVal cName As String = Nothing) As String
-        Dim cDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "h7xy-" & Guid.NewGuid().ToString("N"))
+        Dim cDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "unscanit-xy-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(cDir)
         Dim cPath As String = IO.Path.Combine(cDir, If(cName, "graph.png"))
         Using bmp As New Bitmap(iWidth, iHeight, Imaging.PixelFormat.Format24bppRgb)
@@ -484,7 +484,7 @@ Public Class FormXYTests
                                                                   If fm.Visible Then fm.Close()
                                                               End If
                                                           End Sub)
-                       Dim cFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "h7xy-" & Guid.NewGuid().ToString("N") & ".txt")
+                       Dim cFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "unscanit-xy-" & Guid.NewGuid().ToString("N") & ".txt")
                        Ui.FileAnswers.Enqueue(cFile)
                        Try
                            Ui.Invoke(f, "mnuXYExitToGraphingScreen_Click", Nothing, EventArgs.Empty)
@@ -513,7 +513,7 @@ Public Class FormXYTests
                    Dim f As formXY = OpenXY()
                    Try
                        SetAxes(f, New Point(20, 130), New Point(180, 130), New Point(20, 130), New Point(20, 30), "0", "10", "0", "5")
-                       Dim cFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "h7xy-" & Guid.NewGuid().ToString("N") & ".axs")
+                       Dim cFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "unscanit-xy-" & Guid.NewGuid().ToString("N") & ".axs")
                        Ui.FileAnswers.Enqueue(cFile)
                        Ui.Click(f.mnuXYSaveAxisSetupParameters)
                        Assert.True(IO.File.Exists(cFile))

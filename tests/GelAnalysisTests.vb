@@ -11,7 +11,7 @@ Public Class GelAnalysisTests
 
     ''' <summary>White gel with uniform rectangular bands: (x, y, width, height, darkness).</summary>
     Private Shared Function MakeBandImage(ByVal iWidth As Integer, ByVal iHeight As Integer, ByVal bands As Integer(,)) As String
-        Dim cPath As String = IO.Path.Combine(IO.Path.GetTempPath(), "h11gel-" & Guid.NewGuid().ToString("N") & ".png")
+        Dim cPath As String = IO.Path.Combine(IO.Path.GetTempPath(), "unscanit-gel-" & Guid.NewGuid().ToString("N") & ".png")
         Using bmp As New Bitmap(iWidth, iHeight, Imaging.PixelFormat.Format24bppRgb)
             Using g As Graphics = Graphics.FromImage(bmp)
                 g.Clear(Color.White)
@@ -32,7 +32,7 @@ Public Class GelAnalysisTests
     ''' row c to 0 at c +- 12: (x1, x2, c, d).
     ''' </summary>
     Private Shared Function MakeLaneImage(ByVal bands As Integer(,)) As String
-        Dim cPath As String = IO.Path.Combine(IO.Path.GetTempPath(), "h11lane-" & Guid.NewGuid().ToString("N") & ".png")
+        Dim cPath As String = IO.Path.Combine(IO.Path.GetTempPath(), "unscanit-lane-" & Guid.NewGuid().ToString("N") & ".png")
         Using bmp As New Bitmap(300, 240, Imaging.PixelFormat.Format24bppRgb)
             Using g As Graphics = Graphics.FromImage(bmp)
                 g.Clear(Color.White)
@@ -290,7 +290,7 @@ Public Class GelAnalysisTests
                    Dim cImage As String = Nothing
                    Dim f As formGel = AnalyzedSegments(cImage)
                    Try
-                       Dim cFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "h11results-" & Guid.NewGuid().ToString("N") & ".txt")
+                       Dim cFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "unscanit-results-" & Guid.NewGuid().ToString("N") & ".txt")
                        ' formSave shows the results grid (with the Pixel Total column chosen); its Save
                        ' button writes them.
                        iGelColumnPixelTotal = 1
@@ -601,7 +601,7 @@ Public Class GelAnalysisTests
                    Dim cImage As String = Nothing
                    Dim f As formGel = LaneProfiles(cImage)
                    Try
-                       Dim cFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "h11profile-" & Guid.NewGuid().ToString("N") & ".txt")
+                       Dim cFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "unscanit-profile-" & Guid.NewGuid().ToString("N") & ".txt")
                        Ui.FileAnswers.Enqueue(cFile)
                        Ui.Click(f.ButtonDensitySaveXY)
                        Dim cLines() As String = IO.File.ReadAllLines(cFile)
@@ -886,7 +886,7 @@ Public Class GelAnalysisTests
     Public Sub CalibrationSavedToAFileIsLoadedBackWhenAGelOpensWithTheCalibFile()
         Ui.Run(Sub()
                    Dim cImage As String = MakeBandImage(300, 200, CalibrationPatches)
-                   Dim cFile As String = IO.Path.Combine(Ui.TempDir, "h12calib.txt")
+                   Dim cFile As String = IO.Path.Combine(Ui.TempDir, "unscanit-calib.txt")
                    Dim t As Timer = DrawRegionsLater({{25, 125, 40, 140}, {75, 125, 90, 140}, {125, 125, 140, 140}, {175, 125, 190, 140}}, {"0", "70", "160", "250"})
                    ' Saved from the menu of formGel open as a dialog: no window may stay open over it.
                    Dim cLeft As String = Nothing

@@ -77,7 +77,7 @@ Public Class GraphSaveTests
 
     <Fact>
     Public Sub SaveXYAsCsvClearAndLoadItBack()
-        Dim cFile As String = Path.Combine(Path.GetTempPath(), "h5-save-xy.csv")
+        Dim cFile As String = Path.Combine(Path.GetTempPath(), "unscanit-save-xy.csv")
         File.Delete(cFile)
         Ui.Run(Sub()
                    Dim main As unscanit_7.formMain = StartMain()
@@ -108,7 +108,7 @@ Public Class GraphSaveTests
 
     <Fact>
     Public Sub SaveXYAsJcampAndLoadItBack()
-        Dim cFile As String = Path.Combine(Path.GetTempPath(), "h5-save-xy.jdx")
+        Dim cFile As String = Path.Combine(Path.GetTempPath(), "unscanit-save-xy.jdx")
         File.Delete(cFile)
         Ui.Run(Sub()
                    Dim main As unscanit_7.formMain = StartMain()
@@ -135,7 +135,7 @@ Public Class GraphSaveTests
 
     <Fact>
     Public Sub LoadXYReadsTheCompressedBinaryFormat()
-        Dim cFile As String = Path.Combine(Path.GetTempPath(), "h5-load-xy.bin")
+        Dim cFile As String = Path.Combine(Path.GetTempPath(), "unscanit-load-xy.bin")
         ' Record 1 (28 bytes): "*" mark, point count, min x, x scale, min y, y scale; the points
         ' follow as pairs of Shorts stored as value - 32000.
         Using w As New BinaryWriter(File.Create(cFile))
@@ -162,7 +162,7 @@ Public Class GraphSaveTests
 
     <Fact>
     Public Sub LoadXYReadsAFileShorterThanOneRecord()
-        Dim cFile As String = Path.Combine(Path.GetTempPath(), "h5-short.txt")
+        Dim cFile As String = Path.Combine(Path.GetTempPath(), "unscanit-short.txt")
         File.WriteAllText(cFile, "1" & vbTab & "2" & vbCrLf & "3" & vbTab & "4" & vbCrLf)
         Ui.Run(Sub()
                    Dim main As unscanit_7.formMain = StartMain()
@@ -178,7 +178,7 @@ Public Class GraphSaveTests
 
     <Fact>
     Public Sub DemoRefusesAFileItDidNotSave()
-        Dim cFile As String = Path.Combine(Path.GetTempPath(), "h5-other.txt")
+        Dim cFile As String = Path.Combine(Path.GetTempPath(), "unscanit-other.txt")
         File.WriteAllText(cFile, "1,2" & vbCrLf & "3,4" & vbCrLf & "5,6" & vbCrLf & "7,8" & vbCrLf & "9,10" & vbCrLf & "11,12" & vbCrLf)
         Ui.Run(Sub()
                    Dim main As unscanit_7.formMain = StartMain()
