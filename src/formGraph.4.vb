@@ -292,14 +292,8 @@ PROC_ERR:
 
         ' A zero-width range is widened by 10% of the value. For example, if every X is 5, the
         ' range becomes 5 to 5.5.
-        If sGraphXmin = sGraphXmax Then
-            sGraphXmax = CSng(sGraphXmin + 0.1 * Math.Abs(sGraphXmin))
-            If sGraphXmax = sGraphXmin Then sGraphXmax = sGraphXmin + 1
-        End If
-        If sGraphYmin = sGraphYmax Then
-            sGraphYmax = CSng(sGraphYmin + 0.1 * Math.Abs(sGraphYmin))
-            If sGraphYmax = sGraphYmin Then sGraphYmax = sGraphYmin + 1
-        End If
+        If sGraphXmin = sGraphXmax Then sGraphXmax = GSWidenedMax(sGraphXmin)
+        If sGraphYmin = sGraphYmax Then sGraphYmax = GSWidenedMax(sGraphYmin)
 
         'Swap X and Y limits if reversed Axis is desired
         If iGraphDirectionX = 2 Then
@@ -321,6 +315,14 @@ PROC_ERR:
         Me.Cursor = System.Windows.Forms.Cursors.Default
 
     End Sub
+    ''' <summary>
+    ''' The top of an axis range whose two ends are both sMin: 10% above it, or 1 above it where
+    ''' 10% adds nothing (sMin = 0), so the span that GSGetXP and GSGetYP divide by is never zero.
+    ''' </summary>
+    Private Function GSWidenedMax(ByVal sMin As Single) As Single
+        GSWidenedMax = CSng(sMin + 0.1 * Math.Abs(sMin))
+        If GSWidenedMax = sMin Then GSWidenedMax = sMin + 1
+    End Function
     Private Sub GSDetermineSameX(ByVal myInteger As Integer)
         ' This procedure checks to see if the X Data are sorted with identical values side by side. If the Data
         ' are not identical, it continues. Otherwise, it warns of a potential problem. The Flag indicating

@@ -87,10 +87,10 @@ Partial Public Class formGraph
 				End If
 				
 				'min and max equal codes
-				If sGraphXmin = sGraphXmax Then sGraphXmax = sGraphXmin + If(sGraphXmin = 0, 1.0!, 0.1! * System.Math.Abs(sGraphXmin))
+				If sGraphXmin = sGraphXmax Then sGraphXmax = GSWidenedMax(sGraphXmin)
 				' This keeps the axis span from being zero, which GSGetXP and the Y mapping divide
 				' by. For example, Ymin = Ymax = 2 becomes Ymax = 2.2.
-				If iInteger2 = iXYNum - 1 And sGraphYmin = sGraphYmax Then sGraphYmax = sGraphYmin + If(sGraphYmin = 0, 1.0!, 0.1! * System.Math.Abs(sGraphYmin))
+				If iInteger2 = iXYNum - 1 And sGraphYmin = sGraphYmax Then sGraphYmax = GSWidenedMax(sGraphYmin)
 				
 				'save the derivative values by reassigning the sYTT and sXTT rather than drawing the graph points
 				If bLocalFlag Then
@@ -368,8 +368,8 @@ ErrorHandler:
 				End If
 				
 				'min and max equal codes
-				If sGraphXmin = sGraphXmax Then sGraphXmax = sGraphXmin + If(sGraphXmin = 0, 1.0!, 0.1! * System.Math.Abs(sGraphXmin))
-				If iInteger2 = iSmoothingFrame2 And sGraphYmin = sGraphYmax Then sGraphYmax = sGraphYmin + If(sGraphYmin = 0, 1.0!, 0.1! * System.Math.Abs(sGraphYmin))
+				If sGraphXmin = sGraphXmax Then sGraphXmax = GSWidenedMax(sGraphXmin)
+				If iInteger2 = iSmoothingFrame2 And sGraphYmin = sGraphYmax Then sGraphYmax = GSWidenedMax(sGraphYmin)
 				
 				'save the smoothing data values by reassigning the sYTT and sXTT rather than drawing the graph points
 				If bLocalFlag Then
@@ -661,8 +661,8 @@ ErrorHandler:
 				End If
 				
 				'min and max equal codes
-				If sGraphXmin = sGraphXmax Then sGraphXmax = sGraphXmin + If(sGraphXmin = 0, 1.0!, 0.1! * System.Math.Abs(sGraphXmin))
-				If iInteger2 = iSmoothingFrame2 And sGraphYmin = sGraphYmax Then sGraphYmax = sGraphYmin + If(sGraphYmin = 0, 1.0!, 0.1! * System.Math.Abs(sGraphYmin))
+				If sGraphXmin = sGraphXmax Then sGraphXmax = GSWidenedMax(sGraphXmin)
+				If iInteger2 = iSmoothingFrame2 And sGraphYmin = sGraphYmax Then sGraphYmax = GSWidenedMax(sGraphYmin)
 				
 				'save the smoothing data values by reassigning the sYTT and sXTT rather than drawing the graph points
 				If bLocalFlag Then
